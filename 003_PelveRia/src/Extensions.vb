@@ -1,0 +1,7 @@
+Imports System.Drawing
+Module Extensions
+    Friend Function ToRGB(ByVal Color As Color) As Integer
+        ' Red lands in the low byte, so pure red gives 255; alpha is dropped.
+        Return RGB(Color.R, Color.G, Color.B)
+    End Function
+End Module

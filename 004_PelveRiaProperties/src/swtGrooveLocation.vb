@@ -1,0 +1,12 @@
+#Region "Groove"
+
+''' <summary>
+''' Values follow declaration order from 0, so reordering changes stored numbers.
+''' </summary>
+Public Enum swtGrooveLocation
+    OD
+    ID
+    Face
+End Enum
+
+#End Region

@@ -1,0 +1,9 @@
+''' <summary>
+''' Numbering starts at 1, so the default 0 names no position.
+''' </summary>
+Public Enum swtSpindleTurretPosition
+    RightUpper = 1
+    LeftUpper = 2
+    LeftLower = 3
+    RightLower = 4
+End Enum

@@ -261,6 +261,8 @@ namespace Esprit
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(200)]
         public extern virtual int ResumeRedraw();
+
+        public virtual extern event _IDocumentEvents_OnMachineModeChangeEventHandler OnMachineModeChange;
     }
 
     /// <summary>

@@ -65,6 +65,7 @@ Module EspritExtensions
     ''' AppendExisting is false then it clears any existing graphicobjects from the Selectionset.  If
     ''' the selectionset does not exist it will create a new selectionset with the given name.  If there is an error it throws an exception.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()> _
     Friend Function GetSelectionset(ByRef SelectionSets As SelectionSets _
                                     , Optional ByVal Name As String = "" _
                                     , Optional ByVal AppendExisting As Boolean = False) As SelectionSet
@@ -98,6 +99,7 @@ Module EspritExtensions
     ''' <param name="toolPath"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
+    <System.Runtime.CompilerServices.Extension()> _
     Friend Function GetToolPathList(ByRef toolPath As ToolPath) As List(Of ComGeoBase)
         Try
             Dim mList As New List(Of ComGeoBase)
@@ -117,6 +119,35 @@ Module EspritExtensions
             Throw New Exception("GetToolPathList failed", ex)
         End Try
 
+    End Function
+
+    ''' <summary>
+    ''' Turns a tool path move into its shape: a line move into a ComSegment from its start point
+    ''' (ElementData 0-2) to its end point (3-5), an arc move into a ComArc about its centre (6-8)
+    ''' running counter-clockwise in the XY plane. Other items give Nothing.
+    ''' </summary>
+    Private Function GetComGeoBase(ByVal item As ToolPathItem) As ComGeoBase
+        Dim d = item.ElementData
+        Select Case item.Type
+            Case espToolPathItemType.espToolPathItemTypeLine
+                Dim s As New ComSegment
+                s.StartPoint.SetXyz(d(0), d(1), d(2))
+                s.EndPoint.SetXyz(d(3), d(4), d(5))
+                Return s
+            Case espToolPathItemType.espToolPathItemTypeArc
+                Dim a As New ComArc
+                a.CenterPoint.SetXyz(d(6), d(7), d(8))
+                a.Radius = Math.Sqrt((d(0) - d(6)) ^ 2 + (d(1) - d(7)) ^ 2 + (d(2) - d(8)) ^ 2)
+                a.U.SetXyz((d(0) - d(6)) / a.Radius, (d(1) - d(7)) / a.Radius, 0)
+                a.V.SetXyz(-a.U.Y, a.U.X, 0)
+                Dim endAngle = Math.Atan2((d(3) - d(6)) * a.V.X + (d(4) - d(7)) * a.V.Y, (d(3) - d(6)) * a.U.X + (d(4) - d(7)) * a.U.Y)
+                If endAngle <= 0 Then endAngle += 2 * Math.PI
+                a.StartAngle = 0
+                a.EndAngle = endAngle
+                Return a
+            Case Else
+                Return Nothing
+        End Select
     End Function
 
     ''' <summary>
@@ -412,6 +443,7 @@ Module EspritExtensions
     ''' </summary>
     ''' <param name="arc"></param>
     ''' <remarks></remarks>
+    <System.Runtime.CompilerServices.Extension()> _
     Public Sub ReverseDirection(ByRef arc As Arc)
         Dim tStart As Double
         Dim tEnd As Double
@@ -516,7 +548,7 @@ Module EspritExtensions
     ''' <returns></returns>
     ''' <remarks></remarks>
     <System.Runtime.CompilerServices.Extension()> _
-    Public Function Add(ByVal Planes As Planes, Optional ByVal index As Integer = 0) As Plane
+    Public Function Add(ByVal Planes As Esprit.Planes, Optional ByVal index As Integer = 0) As Plane
         Try
             Dim planename As String
             Dim pindex As Integer
@@ -556,7 +588,7 @@ Module EspritExtensions
     ''' <returns></returns>
     ''' <remarks></remarks>
     <System.Runtime.CompilerServices.Extension()> _
-    Public Function GetPlane(ByVal Planes As Planes, ByVal swtPlane As swtPlane) As Plane
+    Public Function GetPlane(ByVal Planes As Esprit.Planes, ByVal swtPlane As swtPlane) As Plane
         ' The match uses exact Double equality on all nine axis components, with no tolerance, and
         ' considers only work planes. Nothing else about the plane is compared. Take 1 limits the
         ' count to 0 or 1.

@@ -9,5 +9,6 @@ Public Enum swtCornerBreakType
     None
     Chamfer
     Fillet
+    NoCornerBreak = None
 End Enum
 #End Region

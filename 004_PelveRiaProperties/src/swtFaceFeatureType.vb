@@ -9,6 +9,8 @@ Public Enum swtFaceFeatureType
     ''' </summary>
     Face = 1
     CutOff = -1
+    swtFaceFTFace = Face
+    swtFaceFTCutoff = CutOff
 End Enum
 
 #End Region

@@ -7,6 +7,9 @@ Public Enum swtGrooveLocation
     OD
     ID
     Face
+    OD_Groove = OD
+    ID_Groove = ID
+    Face_ODFace = Face
 End Enum
 
 #End Region

@@ -6,11 +6,14 @@
 Public Enum swtPolygonDriveDiam
     inside
     outside
+    OutsideDiameter = outside
 End Enum
 
 Public Enum swtPolygonType
     Contour
     Oscillate
     Standard
+    MillOscillateSingle = Oscillate
+    MillStandardOscillate = Standard
 End Enum
 #End Region

@@ -6,4 +6,9 @@ Public Enum swtSpindleTurretPosition
     LeftUpper = 2
     LeftLower = 3
     RightLower = 4
+    Right_Upper = RightUpper
+    Right_OverSpindle = RightUpper
+    Back_UnderSpindle = LeftUpper
+    Forward_OverSpindle = LeftLower
+    Left_UnderSpindle = RightLower
 End Enum

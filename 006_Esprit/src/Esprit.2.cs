@@ -285,6 +285,8 @@ namespace Esprit
     [DefaultMember("ItemCopy")]
     public interface IToolPath
     {
+        int Count { get; }
+
         [DispId(0)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         ToolPathItem ItemCopy([In] int Index);

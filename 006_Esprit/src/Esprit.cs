@@ -263,6 +263,25 @@ namespace Esprit
         public extern virtual int ResumeRedraw();
 
         public virtual extern event _IDocumentEvents_OnMachineModeChangeEventHandler OnMachineModeChange;
+
+        public virtual extern Application Application { get; }
+        public virtual extern Points Points { get; }
+        public virtual extern Segments Segments { get; }
+        public virtual extern Arcs Arcs { get; }
+        public virtual extern Lines Lines { get; }
+        public virtual extern FeatureChains FeatureChains { get; }
+        public virtual extern FeaturePtops FeaturePtops { get; }
+        public virtual extern FeatureSets FeatureSets { get; }
+        public virtual extern Layers Layers { get; }
+        public virtual extern Layer ActiveLayer { get; set; }
+        public virtual extern Planes Planes { get; }
+        public virtual extern Plane ActivePlane { get; set; }
+        public virtual extern SelectionSets SelectionSets { get; }
+        public virtual extern LatheMachineSetup LatheMachineSetup { get; }
+        public virtual extern Operations Operations { get; }
+        public virtual extern Group Group { get; }
+        public virtual extern EspritConstants.espMachiningMode MachiningMode { get; }
+        public virtual extern EspritConstants.espUnitType SystemUnit { get; }
     }
 
     /// <summary>
@@ -342,6 +361,16 @@ namespace Esprit
         extern void IUnknownElement.SetElement([In, MarshalAs(UnmanagedType.LPArray, SizeParamIndex = 0, SizeConst = 15)] double[] Ele);
         [MethodImpl(MethodImplOptions.InternalCall)]
         extern void IUnknownElement.FireProgrammableEvent();
+
+        public virtual extern string Key { get; }
+        public virtual extern string TypeName { get; }
+        public virtual extern EspritConstants.espGraphicObjectType GraphicObjectType { get; }
+        public virtual extern Document Document { get; }
+        public virtual extern Layer Layer { get; set; }
+        public virtual extern int Color { get; set; }
+
+        public virtual extern string Name { get; set; }
+        public virtual extern EspritProperties.CustomProperties CustomProperties { get; }
     }
 
     /// <summary>

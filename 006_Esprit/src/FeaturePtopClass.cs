@@ -70,5 +70,22 @@ namespace Esprit
         [System.Runtime.InteropServices.DispIdAttribute(140)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void Insert(int InsertBeforeIndex, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] Esprit.IGraphicObject pIGraphicObject);
+
+        public virtual extern string Key { get; }
+        public virtual extern string TypeName { get; }
+        public virtual extern EspritConstants.espGraphicObjectType GraphicObjectType { get; }
+        public virtual extern Document Document { get; }
+        public virtual extern Layer Layer { get; set; }
+        public virtual extern int Color { get; set; }
+
+        public virtual extern IGraphicObject this[int Index] { get; }
+        public virtual extern Plane Plane { get; set; }
+        public virtual extern double Diameter { get; set; }
+        public virtual extern double Depth { get; set; }
+        public virtual extern double BottomAngle { get; set; }
+        public virtual extern double ChamferAngle { get; set; }
+        public virtual extern double ChamferDiameter { get; set; }
+        public virtual extern string Name { get; set; }
+        public virtual extern EspritProperties.CustomProperties CustomProperties { get; }
     }
 }

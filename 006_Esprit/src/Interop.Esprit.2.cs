@@ -139,6 +139,8 @@ namespace Esprit
         public virtual extern void InsertArray([In] int Index, [In, MarshalAs(UnmanagedType.SafeArray, SafeArraySubType=VarEnum.VT_RECORD, SafeArrayUserDefinedSubType=typeof(ToolPathItem))] ref Array pVal);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(10)]
         public virtual extern void ReplaceArray([In] int Index, [In, MarshalAs(UnmanagedType.SafeArray, SafeArraySubType=VarEnum.VT_RECORD, SafeArrayUserDefinedSubType=typeof(ToolPathItem))] ref Array pVal);
+
+        public virtual extern int Count { get; }
     }
 
     [Guid("8995AAF4-60D7-4CFD-A4F3-E7E341E34536"), StructLayout(LayoutKind.Sequential, Pack=8)]
@@ -196,6 +198,13 @@ namespace Esprit
         public virtual extern void SetElement([MarshalAs(UnmanagedType.LPArray, SizeConst=15, SizeParamIndex=0), In] double[] Ele);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x19)]
         public virtual extern void FireProgrammableEvent();
+
+        public virtual extern string Key { get; }
+        public virtual extern string TypeName { get; }
+        public virtual extern EspritConstants.espGraphicObjectType GraphicObjectType { get; }
+        public virtual extern Document Document { get; }
+        public virtual extern Layer Layer { get; set; }
+        public virtual extern int Color { get; set; }
     }
 
     [ComImport, Guid("A174EED4-EE54-4F38-969F-F6E5032B2BC5"), ClassInterface((short) 0), TypeLibType((short) 2)]

@@ -59,6 +59,17 @@ namespace Esprit
         [System.Runtime.InteropServices.DispIdAttribute(107)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         public virtual extern void Remove([System.Runtime.InteropServices.InAttribute()] int Index);
+
+        public virtual extern string Key { get; }
+        public virtual extern string TypeName { get; }
+        public virtual extern EspritConstants.espGraphicObjectType GraphicObjectType { get; }
+        public virtual extern Document Document { get; }
+        public virtual extern Layer Layer { get; set; }
+        public virtual extern int Color { get; set; }
+
+        public virtual extern void Add(object Item, object DigitizeInformation = null);
+        public virtual extern string Name { get; set; }
+        public virtual extern EspritProperties.CustomProperties CustomProperties { get; }
     }
     
     /// <summary>
@@ -207,6 +218,16 @@ namespace Esprit
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         extern void IUnknownElement.FireProgrammableEvent();
+
+        public virtual extern string Key { get; }
+        public virtual extern string TypeName { get; }
+        public virtual extern EspritConstants.espGraphicObjectType GraphicObjectType { get; }
+        public virtual extern Document Document { get; }
+        public virtual extern Layer Layer { get; set; }
+        public virtual extern int Color { get; set; }
+
+        public virtual extern string Name { get; set; }
+        public virtual extern EspritProperties.CustomProperties CustomProperties { get; }
     }
     
     /// <summary>
@@ -327,6 +348,13 @@ namespace Esprit
         [System.Runtime.InteropServices.DispIdAttribute(25)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         public virtual extern void FireProgrammableEvent();
+
+        public virtual extern string Key { get; }
+        public virtual extern string TypeName { get; }
+        public virtual extern EspritConstants.espGraphicObjectType GraphicObjectType { get; }
+        public virtual extern Document Document { get; }
+        public virtual extern Layer Layer { get; set; }
+        public virtual extern int Color { get; set; }
     }
     
     [System.Runtime.InteropServices.ComImportAttribute()]
@@ -456,6 +484,9 @@ namespace Esprit
         [System.Runtime.InteropServices.DispIdAttribute(7)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         public virtual extern bool Contains([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object Item);
+
+        public virtual extern int Count { get; }
+        public virtual extern IGraphicObject this[int Index] { get; }
     }
     
     [System.Runtime.InteropServices.ComImportAttribute()]

@@ -24,5 +24,12 @@ namespace Esprit{
 		public virtual extern void Open([In, MarshalAsAttribute(UnmanagedType.BStr)] string FileName); 
 
 	
+
+	    public virtual extern double OutsideDiameter { get; }
+	    public virtual extern double InsideDiameter { get; }
+	    public virtual extern EspritConstants.espLatheStockType StockType { get; }
+	    public virtual extern double PartStockLength { get; }
+	    public virtual extern double BarDiameter { get; }
+	    public virtual extern Spindles Spindles { get; }
 	}
 }

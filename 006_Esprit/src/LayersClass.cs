@@ -31,5 +31,7 @@ namespace Esprit{
 		[TypeLibFunc(((System.Int16)(1))), DispId(-4)] 
 		public virtual extern IEnumerator GetEnumerator(); 
 
+
+	    public virtual extern Document Document { get; }
 	}
 }

@@ -210,18 +210,51 @@ namespace Esprit
 
     // User interface
 
-    public interface IDockingBar { }
-    public interface ToolBar : IToolBar { }
-    public interface ToolBars : IToolBars { }
-    public interface ToolBarControl : IToolBarControl { }
+    public interface IDockingBar
+    {
+        string Name { get; }
+        bool Visible { get; set; }
+    }
+    public interface ToolBar : IToolBar
+    {
+        int Count { get; }
+        ToolBarControl this[int Index] { get; }
+    }
+    public interface ToolBars : IToolBars
+    {
+        ToolBar this[object Index] { get; }
+    }
+    public interface ToolBarControl : IToolBarControl
+    {
+        bool Enabled { get; set; }
+    }
     public interface IGUI { }
     public interface GUI : IGUI, _IGUIEvents_Event { }
 
-    public interface IPMTab { }
+    public interface IPMTab
+    {
+        string Caption { get; }
+        int HWND { get; }
+    }
     public interface PMTab : IPMTab { }
-    public interface IPMTabs : IEnumerable { }
+    public interface IPMTabs : IEnumerable
+    {
+        PMTab Add(int hWnd, string Caption, object hIcon);
+        void Remove(int hWnd);
+        PMTab ActiveTab { get; set; }
+        int HWND { get; }
+    }
     public interface PMTabs : IPMTabs { }
-    public interface IProjectManager { }
+    public interface IProjectManager
+    {
+        bool Visible { get; set; }
+        int Left { get; }
+        int Top { get; }
+        int Width { get; }
+        int Height { get; }
+        void Move(int Left, int Top, int Width, int Height);
+        PMTabs PMTabs { get; }
+    }
     public interface ProjectManager : IProjectManager { }
     public interface IOutputWindow
     {
@@ -246,6 +279,9 @@ namespace Esprit
         Document Document { get; }
         OutputWindow OutputWindow { get; }
         bool Visible { get; set; }
+        ToolBars ToolBars { get; }
+        EspritCommands.AddIn AddIn { get; }
+        ProjectManager ProjectManager { get; }
     }
     public interface Application : IDualApplication, _IApplicationEvents_Event { }
 

@@ -72,6 +72,11 @@ namespace Esprit
         public virtual extern ToolBarControl Add([In] EspritConstants.espToolBarControl Type, [In, MarshalAs(UnmanagedType.BStr)] string Name, [In] int Command, [In, Optional, MarshalAs(UnmanagedType.Struct)] object Position);
         [DispId(0x69), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void Remove([In] int Index);
+
+        public virtual extern int Count { get; }
+        public virtual extern ToolBarControl this[int Index] { get; }
+        public virtual extern string Name { get; }
+        public virtual extern bool Visible { get; set; }
     }
 
     [ComImport, TypeLibType((short) 2), ClassInterface((short) 0), Guid("3E167BE8-C7F1-482C-80E5-0D45C8D0DE7E")]
@@ -81,6 +86,8 @@ namespace Esprit
         public virtual extern void SetBitmap([In, MarshalAs(UnmanagedType.BStr)] string SmallBitmap, [In, MarshalAs(UnmanagedType.BStr)] string LargeBitmap);
         [DispId(8), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void GetBitmap([MarshalAs(UnmanagedType.BStr)] out string SmallBitmap, [MarshalAs(UnmanagedType.BStr)] out string LargeBitmap);
+
+        public virtual extern bool Enabled { get; set; }
     }
 
     [ComImport, TypeLibType((short) 2), ClassInterface((short) 0), Guid("EB967221-3C55-4BD7-9BF3-95F169E3E33A")]
@@ -96,6 +103,8 @@ namespace Esprit
         public virtual extern void Remove([In, MarshalAs(UnmanagedType.Struct)] object Index);
         [DispId(7), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void ResetAll();
+
+        public virtual extern ToolBar this[object Index] { get; }
     }
 
     [ComImport, ClassInterface((short) 0), TypeLibType((short) 2), Guid("397911DC-BF58-45AD-B302-23D37D18EABA"), DefaultMember("ItemCopy")]

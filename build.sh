@@ -3,7 +3,8 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build PelveRia.slnx -nologo -v q
-export MONO_IOMAP=all
+cc -shared -fPIC -o stubs/user32/libuser32.so stubs/user32/user32.c
+export MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/stubs/user32${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 set +e
 xvfb-run -a mono "$runner" tests/PelveRia.Tests/bin/Debug/net48/PelveRia.Tests.dll -parallel none -noshadow | tee /tmp/pelveria-tests.log

@@ -309,7 +309,7 @@ Public Class FeatureGeometry
                 Dim seg3 As Esprit.Segment = eDoc.GetSegment(pei2, pei3top)
                 leftEdge = seg3
                 pei3 = eDoc.GetPoint(pei3top.X, pei2.Y + grooveWidth - bottomCornerBreakDim, 0)
-                Dim pei3bot As Esprit.Point = eDoc.GetPoint(pei3.X + bottomCornerBreakDim, pei2.Y, 0)
+                Dim pei3bot As Esprit.Point = eDoc.GetPoint(pei3.X - bottomCornerBreakDim, pei3.Y + bottomCornerBreakDim, 0)
                 Dim seg3bot As Esprit.Segment = eDoc.GetSegment(pei3, pei3bot)
                 innerEdge = seg3bot
             Else

@@ -47,9 +47,8 @@ Public Class FeatureGeometryTests
         Dim idGroove = Doc.Chains()(0), faceGroove = Doc.Chains()(1)
         Assert.StartsWith("4.5,4>5,4.5 ", Path(idGroove))
         Assert.Equal("ID", Prop(idGroove, "Type of Work"))
-        Assert.StartsWith("5,3.5>5.5,4 5.5,4>6.5,4 6.5,4>7,4.5 ", Path(faceGroove))
+        Assert.Equal("5,3.5>5.5,4 5.5,4>6.5,4 6.5,4>7,4.5 7,4.5>7,7.5 7,7.5>6.5,8 6.5,8>5.5,8 5.5,8>5,8.5", Path(faceGroove))
         Assert.Equal("Face", Prop(faceGroove, "Type of Work"))
-        Assert.Equal(7, faceGroove.Count)
     End Sub
 
     <Fact>

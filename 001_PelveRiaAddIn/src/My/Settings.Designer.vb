@@ -14,6 +14,17 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Mono's settings file keeps a setting that still holds its default as an empty value, which
+        ''' the next session reads back instead of the default; so every value is written as it is.
+        ''' </summary>
+        Protected Overrides Sub OnSettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs)
+            For Each setting As Global.System.Configuration.SettingsProperty In Properties
+                Me(setting.Name) = Me(setting.Name)
+            Next
+            MyBase.OnSettingsSaving(sender, e)
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property frmCenterDrill_edtBotAgle() As String

@@ -11,12 +11,13 @@ namespace Bestcode.MathParser
     {
         public string Expression { get; set; }
 
-        /// <summary>The value of Expression, e.g. "2*3.5" gives 7. Throws when the text is not an
-        /// arithmetic expression or has no value.</summary>
+        /// <summary>The value of Expression, e.g. "2*3.5" gives 7; an empty expression gives 0. Throws
+        /// when the text is not an arithmetic expression.</summary>
         public double Value
         {
             get
             {
+                if (string.IsNullOrWhiteSpace(Expression)) return 0;
                 object result = new DataTable().Compute(Expression, string.Empty);
                 if (result == null || result is DBNull)
                     throw new FormatException("The expression \"" + Expression + "\" has no value.");

@@ -25,11 +25,11 @@ namespace Esprit{
 
 	
 
-	    public virtual extern double OutsideDiameter { get; }
-	    public virtual extern double InsideDiameter { get; }
-	    public virtual extern EspritConstants.espLatheStockType StockType { get; }
-	    public virtual extern double PartStockLength { get; }
-	    public virtual extern double BarDiameter { get; }
-	    public virtual extern Spindles Spindles { get; }
+		public virtual extern double OutsideDiameter { get; }
+		public virtual extern double InsideDiameter { get; }
+		public virtual extern EspritConstants.espLatheStockType StockType { get; }
+		public virtual extern double PartStockLength { get; }
+		public virtual extern double BarDiameter { get; }
+		public virtual extern Spindles Spindles { get; }
 	}
 }

@@ -32,6 +32,6 @@ namespace Esprit{
 		public virtual extern IEnumerator GetEnumerator(); 
 
 
-	    public virtual extern Document Document { get; }
+		public virtual extern Document Document { get; }
 	}
 }

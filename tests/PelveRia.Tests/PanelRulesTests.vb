@@ -9,14 +9,14 @@ Public Class PanelRulesTests
     Public Sub APanelOpensOneTabPerCaptionAndClosingItRestoresThePane()
         WithHost(Sub(app, window)
                      Dim pm = app.ProjectManager
+                     OpenPanel(app, "Face Feature").Close()
+                     Assert.Empty(pm.PMTabs.Cast(Of HostPMTab))
+                     Assert.Equal(250, pm.Width)
                      Dim face = OpenPanel(app, "Face Feature")
                      Assert.Equal(300, pm.Width)
                      OpenPanel(app, "Cut Off Feature")
                      Assert.Same(face, OpenPanel(app, "Face Feature"))
                      Assert.Equal({"Face", "Cut Off"}, pm.PMTabs.Cast(Of HostPMTab).Select(Function(t) t.Caption).ToArray)
-                     face.Close()
-                     Assert.Equal({"Cut Off"}, pm.PMTabs.Cast(Of HostPMTab).Select(Function(t) t.Caption).ToArray)
-                     Assert.Equal(300, pm.Width)
                  End Sub)
     End Sub
 

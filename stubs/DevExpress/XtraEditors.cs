@@ -98,6 +98,23 @@ namespace DevExpress.XtraEditors
         /// <summary>Shows EditValue in the hosted control.</summary>
         protected abstract void ShowEditValue();
 
+        /// <summary>True while the value is being put into the hosted control, so that its change
+        /// events are not taken as input.</summary>
+        protected bool Showing { get; private set; }
+
+        protected void WhileShowing(Action show)
+        {
+            Showing = true;
+            try
+            {
+                show();
+            }
+            finally
+            {
+                Showing = false;
+            }
+        }
+
         protected virtual void OnEditValueChanged(EventArgs e)
         {
             var handler = EditValueChanged;
@@ -109,12 +126,11 @@ namespace DevExpress.XtraEditors
     public class TextEdit : BaseEdit
     {
         private readonly TextBox box = new TextBox();
-        private bool showing;
 
         public TextEdit()
         {
             Properties = new RepositoryItemTextEdit();
-            box.TextChanged += (s, e) => { if (!showing) SetEditValueFromEditor(box.Text); };
+            box.TextChanged += (s, e) => { if (!Showing) SetEditValueFromEditor(box.Text); };
             HostEditor(box);
             Size = new Size(100, 20);
         }
@@ -134,15 +150,10 @@ namespace DevExpress.XtraEditors
 
         protected override void ShowEditValue()
         {
-            showing = true;
-            try
+            WhileShowing(() =>
             {
                 box.Text = EditValue == null ? string.Empty : Convert.ToString(EditValue);
-            }
-            finally
-            {
-                showing = false;
-            }
+            });
         }
     }
 
@@ -151,7 +162,6 @@ namespace DevExpress.XtraEditors
     public class ComboBoxEdit : BaseEdit
     {
         private readonly ComboBox box = new ComboBox();
-        private bool showing;
 
         public event EventHandler SelectedValueChanged;
 
@@ -160,11 +170,11 @@ namespace DevExpress.XtraEditors
             Properties = new RepositoryItemComboBox(this);
             box.SelectedIndexChanged += (s, e) =>
             {
-                if (!showing && box.SelectedIndex >= 0) SetEditValueFromEditor(Properties.Items[box.SelectedIndex]);
+                if (!Showing && box.SelectedIndex >= 0) SetEditValueFromEditor(Properties.Items[box.SelectedIndex]);
             };
             box.TextChanged += (s, e) =>
             {
-                if (!showing && box.DropDownStyle == ComboBoxStyle.DropDown && box.SelectedIndex < 0) SetEditValueFromEditor(box.Text);
+                if (!Showing && box.DropDownStyle == ComboBoxStyle.DropDown && box.SelectedIndex < 0) SetEditValueFromEditor(box.Text);
             };
             HostEditor(box);
             Size = new Size(100, 20);
@@ -175,35 +185,25 @@ namespace DevExpress.XtraEditors
 
         internal void ApplyProperties()
         {
-            showing = true;
-            try
+            WhileShowing(() =>
             {
                 box.DropDownStyle = Properties.TextEditStyle == TextEditStyles.DisableTextEditor ? ComboBoxStyle.DropDownList : ComboBoxStyle.DropDown;
                 box.MaxDropDownItems = Math.Min(100, Math.Max(1, Properties.DropDownRows));
                 box.Items.Clear();
                 foreach (var item in Properties.Items) box.Items.Add(item);
-            }
-            finally
-            {
-                showing = false;
-            }
+            });
             ShowEditValue();
         }
 
         protected override void ShowEditValue()
         {
-            showing = true;
-            try
+            WhileShowing(() =>
             {
                 int index = EditValue == null ? -1 : Properties.Items.IndexOf(EditValue);
                 box.SelectedIndex = index;
                 if (index < 0 && box.DropDownStyle == ComboBoxStyle.DropDown)
                     box.Text = EditValue == null ? string.Empty : Convert.ToString(EditValue);
-            }
-            finally
-            {
-                showing = false;
-            }
+            });
         }
 
         protected override void OnEditValueChanged(EventArgs e)
@@ -219,7 +219,6 @@ namespace DevExpress.XtraEditors
     public class ImageComboBoxEdit : BaseEdit
     {
         private readonly ComboBox box = new ComboBox();
-        private bool showing;
         private int lastIndex = -1;
 
         public event EventHandler SelectedIndexChanged;
@@ -230,7 +229,7 @@ namespace DevExpress.XtraEditors
             box.DropDownStyle = ComboBoxStyle.DropDownList;
             box.SelectedIndexChanged += (s, e) =>
             {
-                if (!showing && box.SelectedIndex >= 0) SelectedIndex = box.SelectedIndex;
+                if (!Showing && box.SelectedIndex >= 0) SelectedIndex = box.SelectedIndex;
             };
             HostEditor(box);
             Size = new Size(100, 20);
@@ -255,31 +254,21 @@ namespace DevExpress.XtraEditors
         /// <summary>Refills the list after the items change; the value stays and no event is raised.</summary>
         internal void ApplyProperties()
         {
-            showing = true;
-            try
+            WhileShowing(() =>
             {
                 box.Items.Clear();
                 foreach (var item in Properties.Items) box.Items.Add(item);
-            }
-            finally
-            {
-                showing = false;
-            }
+            });
             ShowEditValue();
             lastIndex = SelectedIndex;
         }
 
         protected override void ShowEditValue()
         {
-            showing = true;
-            try
+            WhileShowing(() =>
             {
                 box.SelectedIndex = SelectedIndex;
-            }
-            finally
-            {
-                showing = false;
-            }
+            });
         }
 
         protected override void OnEditValueChanged(EventArgs e)
@@ -297,7 +286,6 @@ namespace DevExpress.XtraEditors
     public class CheckEdit : BaseEdit
     {
         private readonly CheckBox box = new CheckBox();
-        private bool showing;
 
         public event EventHandler CheckedChanged;
 
@@ -307,7 +295,7 @@ namespace DevExpress.XtraEditors
         {
             Properties = new RepositoryItemCheckEdit(this);
             InitEditValue(false);
-            box.CheckedChanged += (s, e) => { if (!showing) EditValue = box.Checked; };
+            box.CheckedChanged += (s, e) => { if (!Showing) EditValue = box.Checked; };
             HostEditor(box);
             Size = new Size(75, 19);
         }
@@ -327,15 +315,10 @@ namespace DevExpress.XtraEditors
 
         protected override void ShowEditValue()
         {
-            showing = true;
-            try
+            WhileShowing(() =>
             {
                 box.Checked = Checked;
-            }
-            finally
-            {
-                showing = false;
-            }
+            });
         }
 
         protected override void OnEditValueChanged(EventArgs e)

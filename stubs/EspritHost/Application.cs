@@ -87,8 +87,6 @@ namespace EspritHost
             OnCommand?.Invoke(c.Cookie, c.UserId);
             return true;
         }
-        /// <summary>The id of the command with the given name, or 0.</summary>
-        public int CommandId(string name) => Commands.FirstOrDefault(c => c.Value.Name == name).Key;
     }
 
     public class HostToolBars : E.ToolBars

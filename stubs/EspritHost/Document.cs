@@ -346,8 +346,6 @@ namespace EspritHost
         public double BarDiameter { get; set; } = 20;
         public HostSpindles Spindles { get; } = new HostSpindles();
         E.Spindles E.ILatheMachineSetup.Spindles => Spindles;
-        /// <summary>The first main spindle.</summary>
-        public HostSpindle MainSpindle => Spindles.List.First(s => s.Type == espSpindleType.espSpindleMain);
     }
 
     public class HostSpindles : E.Spindles

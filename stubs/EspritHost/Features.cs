@@ -27,8 +27,6 @@ namespace EspritHost
         public HostCustomProperty this[object Index] =>
             Index is string name ? items.FirstOrDefault(p => p.Name == name)
             : Convert.ToInt32(Index) is int i && i >= 1 && i <= items.Count ? items[i - 1] : null;
-        /// <summary>The value of a property, looked up in a folder when one is given; null when missing.</summary>
-        public object ValueOf(string name, string folder = null) => (folder == null ? this : this[folder])?[name]?.Value;
         internal void CopyTo(HostCustomProperties target)
         {
             foreach (var p in items)

@@ -124,7 +124,7 @@ Module EspritExtensions
     ''' <summary>
     ''' Turns a tool path move into its shape: a line move into a ComSegment from its start point
     ''' (ElementData 0-2) to its end point (3-5), an arc move into a ComArc about its centre (6-8)
-    ''' running counter-clockwise in the XY plane. Other items give Nothing.
+    ''' running counter-clockwise in the XY plane. Other items, and arcs of no radius, give Nothing.
     ''' </summary>
     Private Function GetComGeoBase(ByVal item As ToolPathItem) As ComGeoBase
         Dim d = item.ElementData
@@ -138,6 +138,7 @@ Module EspritExtensions
                 Dim a As New ComArc
                 a.CenterPoint.SetXyz(d(6), d(7), d(8))
                 a.Radius = Math.Sqrt((d(0) - d(6)) ^ 2 + (d(1) - d(7)) ^ 2 + (d(2) - d(8)) ^ 2)
+                If a.Radius = 0 Then Return Nothing
                 a.U.SetXyz((d(0) - d(6)) / a.Radius, (d(1) - d(7)) / a.Radius, 0)
                 a.V.SetXyz(-a.U.Y, a.U.X, 0)
                 Dim endAngle = Math.Atan2((d(3) - d(6)) * a.V.X + (d(4) - d(7)) * a.V.Y, (d(3) - d(6)) * a.U.X + (d(4) - d(7)) * a.U.Y)

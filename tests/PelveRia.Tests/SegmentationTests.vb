@@ -1,3 +1,4 @@
+Imports PelveRia.Properties
 Imports EspritHost
 
 Public Class SegmentationTests
@@ -34,6 +35,15 @@ Public Class SegmentationTests
         Assert.DoesNotContain("Groove C Collide", output)
         Assert.Contains("Groove C MinX:20 MaxX:25", output)
         Assert.Equal(segmentsBefore + 4, doc.Segments.Cast(Of Object).Count)
+    End Sub
+
+    <Fact>
+    Public Sub AnOperationThroughCornersOfNoSizeKeepsItsRange()
+        Dim library = NewLibrary()
+        library.TurnGeometry.GrooveODFeature(4, 10, 10, 6, 10, swtSpindleTurretPosition.RightUpper, swtCornerBreakType.NoCornerBreak, 0, swtCornerBreakType.NoCornerBreak, 0)
+        CType(PelveRia.Application.EDoc, HostDocument).AddOperation(OnlyChain(), "Groove")
+        library.Segmentation.GetCollidingOperations()
+        Assert.Contains("Groove MinX:10 MaxX:14", CType(PelveRia.Application.EApp, HostApplication).OutputWindow.AllText)
     End Sub
 
 End Class

@@ -50,6 +50,7 @@ namespace EspritHost
             document.DropDownItems.Add("Close", null, (s, e) => app.CloseDocument());
             document.DropDownItems.Add("Turning mode", null, (s, e) => SetMode(espMachiningMode.espTurningMode));
             document.DropDownItems.Add("Milling mode", null, (s, e) => SetMode(espMachiningMode.espMillingMode));
+            document.DropDownItems.Add("Operation from selected chains", null, (s, e) => AddOperations());
             menu.Items.Add(document);
             var pane = app.ProjectManager.Pane;
             pane.Dock = DockStyle.Left;
@@ -75,6 +76,13 @@ namespace EspritHost
         }
 
         void SetMode(espMachiningMode mode) { if (app.Document != null) app.Document.MachiningMode = mode; }
+        /// <summary>Makes one operation (Op 1, Op 2, ...) from each feature chain in the selection, as the host's machining commands would.</summary>
+        void AddOperations()
+        {
+            foreach (var chain in app.Document?.Group.Cast<object>().OfType<HostFeatureChain>() ?? Enumerable.Empty<HostFeatureChain>())
+                Say("Operation " + app.Document.AddOperation(chain, "Op " + (app.Document.Operations.Count + 1)).Name + " made from " + chain.Name);
+        }
+
         void Say(string text) => app.OutputWindow.Text(text + "\r\n");
 
         /// <summary>Follows the current document: its features are listed again on each Refresh.</summary>

@@ -79,8 +79,10 @@ namespace EspritHost
         /// <summary>Makes one operation (Op 1, Op 2, ...) from each feature chain in the selection, as the host's machining commands would.</summary>
         void AddOperations()
         {
-            foreach (var chain in app.Document?.Group.Cast<object>().OfType<HostFeatureChain>() ?? Enumerable.Empty<HostFeatureChain>())
-                Say("Operation " + app.Document.AddOperation(chain, "Op " + (app.Document.Operations.Count + 1)).Name + " made from " + chain.Name);
+            var doc = app.Document;
+            if (doc == null) return;
+            foreach (var chain in doc.Group.Cast<object>().OfType<HostFeatureChain>())
+                Say("Operation " + doc.AddOperation(chain, "Op " + (doc.Operations.Count + 1)).Name + " made from " + chain.Name);
         }
 
         void Say(string text) => app.OutputWindow.Text(text + "\r\n");

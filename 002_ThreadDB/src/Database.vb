@@ -94,8 +94,8 @@ Public Class Database
                     info = New ThreadInfo
 
                     For Each threadDetail As XmlElement In threadElement.ChildNodes
-                        ' An empty element has no first child, so it stops the load here.
-                        Dim vlu As String = threadDetail.FirstChild.Value.ToString
+                        ' An empty element gives an empty text.
+                        Dim vlu As String = threadDetail.InnerText
 
                         ' take the parameter and assign it to its corresponding class variable
 
@@ -103,37 +103,37 @@ Public Class Database
 
                             Case "ID"
                                 ' A malformed ID throws and aborts the whole load, unlike the
-                                ' numeric fields below.
-                                info.ID = New System.Guid(vlu)
+                                ' numeric fields below; an empty one leaves Guid.Empty.
+                                If vlu <> "" Then info.ID = New System.Guid(vlu)
                             Case "Designation"
                                 info.Designation = vlu
                             Case "NominalDiameterInch"
-                                ' TryParse uses the current culture's number format and sets the
-                                ' field to 0 when the text does not parse. Element names not
-                                ' listed here are ignored.
-                                Double.TryParse(vlu, info.NominalDiameterInch)
+                                ' The file writes numbers with a point whatever the culture;
+                                ' TryParse sets the field to 0 when the text does not parse.
+                                ' Element names not listed here are ignored.
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.NominalDiameterInch)
                             Case "NominalDiameterMetric"
-                                Double.TryParse(vlu, info.NominalDiameterMetric)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.NominalDiameterMetric)
                             Case "LeadInch"
-                                Double.TryParse(vlu, info.LeadInch)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.LeadInch)
                             Case "LeadMetric"
-                                Double.TryParse(vlu, info.LeadMetric)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.LeadMetric)
                             Case "ETMajorDiameterInch"
-                                Double.TryParse(vlu, info.ETMajorDiameterInch)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ETMajorDiameterInch)
                             Case "ETMajorDiameterMetric"
-                                Double.TryParse(vlu, info.ETMajorDiameterMetric)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ETMajorDiameterMetric)
                             Case "ETMinorDiameterInch"
-                                Double.TryParse(vlu, info.ETMinorDiameterInch)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ETMinorDiameterInch)
                             Case "ETMinorDiameterMetric"
-                                Double.TryParse(vlu, info.ETMinorDiameterMetric)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ETMinorDiameterMetric)
                             Case "ITMajorDiameterInch"
-                                Double.TryParse(vlu, info.ITMajorDiameterInch)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ITMajorDiameterInch)
                             Case "ITMajorDiameterMetric"
-                                Double.TryParse(vlu, info.ITMajorDiameterMetric)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ITMajorDiameterMetric)
                             Case "ITMinorDiameterInch"
-                                Double.TryParse(vlu, info.ITMinorDiameterInch)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ITMinorDiameterInch)
                             Case "ITMinorDiameterMetric"
-                                Double.TryParse(vlu, info.ITMinorDiameterMetric)
+                                Double.TryParse(vlu, NumberStyles.Float, CultureInfo.InvariantCulture, info.ITMinorDiameterMetric)
                         End Select
 
                     Next

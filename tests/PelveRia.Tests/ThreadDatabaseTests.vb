@@ -25,4 +25,24 @@ Public Class ThreadDatabaseTests
         Assert.Contains("UThreadTables.xml", ex.Message)
     End Sub
 
+    ''' <summary>A new folder with a thread table file of one table, "Blank Test", whose one thread has an empty ID and designation.</summary>
+    Friend Shared Function WriteBlankTable() As String
+        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)).FullName
+        IO.File.WriteAllText(IO.Path.Combine(folder, "UThreadTables.xml"), "<?xml version=""1.0""?><NewDataSet><Blank_x0020_Test><ID /><Designation></Designation><LeadMetric>1.5</LeadMetric></Blank_x0020_Test></NewDataSet>")
+        Return folder
+    End Function
+
+    <Fact>
+    Public Sub EmptyFieldsAndPointDecimalsLoadInAnyCulture()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim thread = New ThreadDB.Database(IO.Path.Combine(WriteBlankTable(), "UThreadTables.xml"), "").ThreadTables.Single(Function(t) t.Name = "Blank Test").Threads.Single
+            Assert.Equal(1.5, thread.LeadMetric)
+            Assert.Equal("", thread.Designation)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
 End Class

@@ -171,16 +171,16 @@ Module EspritExtensions
             Dim doc As Document = Sketch.First.Document
             For Each go As GraphicObject In Sketch
                 ' With AddToDocument set, arcs and segments are copied into the document as new
-                ' objects. The returned objects are not kept, and go itself is what gets
-                ' intersected.
+                ' objects through their shapes. The returned objects are not kept, and go itself
+                ' is what gets intersected.
                 Select Case AddToDocument
                     Case True
                         'Adding is required because the Intersect command does not
                         'Use Segment or Arc Geometry, it always wants Line, Plane, Sphere, Circle
                         If go.GraphicObjectType = espGraphicObjectType.espGraphicObjectTypeArc Then
-                            ToArc(CType(go, ComArc), AddToDocument)
+                            ToArc(ToComArc(go), AddToDocument)
                         ElseIf go.GraphicObjectType = espGraphicObjectType.espGraphicObjectTypeSegment Then
-                            toSegment(CType(go, ComSegment), doc, AddToDocument)
+                            toSegment(toComSegment(go), doc, AddToDocument)
                         End If
                 End Select
 
@@ -568,7 +568,7 @@ Module EspritExtensions
                 ' leads to creating a plane.
                 NewPlane = Planes.Item(planename)
                 'plane name is already within the planes collection
-                Return Add(Planes, index + 1)
+                Return Add(Planes, pindex + 1)
             Catch ex As Exception
                 'not in the collection, so create a new plane
                 Dim pl As Plane = Planes.Add(planename)

@@ -31,8 +31,7 @@ Public Class FeatureGeometry
                                ByVal zeroOffset As Double, ByVal spindleTurretPosition As Properties.swtSpindleTurretPosition, ByVal topCornerBreakType As Properties.swtCornerBreakType, _
                                ByVal topCornerBreakDim As Double, ByVal bottomCornerBreakType As Properties.swtCornerBreakType, ByVal bottomCornerBreakDim As Double)
 
-        ' CloseUndoTransaction is reached only if every step before it succeeds. A throw leaves
-        ' the transaction open.
+        ' A throw closes the undo transaction in the Catch before it is passed on.
         Try
 
             'start the undo transaction
@@ -139,6 +138,7 @@ Public Class FeatureGeometry
             eDoc.CloseUndoTransaction(True)
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             ' The message is joined with vbCrLf and the inner exception is kept, so callers can
             ' show both lines and still reach the cause.
             Throw New System.Exception("Turn Groove Feature Failed" & vbCrLf & ex.Message, ex)
@@ -248,6 +248,7 @@ Public Class FeatureGeometry
             eDoc.CloseUndoTransaction(True)
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New System.Exception("Turn Groove Feature Failed" & vbCrLf & ex.Message, ex)
         End Try
 
@@ -357,6 +358,7 @@ Public Class FeatureGeometry
             eDoc.CloseUndoTransaction(True)
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New System.Exception("Turn Groove Face Feature Failed" & vbCrLf & ex.Message, ex)
         End Try
 
@@ -433,6 +435,7 @@ Public Class FeatureGeometry
             eDoc.CloseUndoTransaction(True)
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New System.Exception("Turn Face Feature Failed" & vbCrLf & ex.Message, ex)
         End Try
 
@@ -612,6 +615,7 @@ Public Class FeatureGeometry
             eDoc.CloseUndoTransaction(True)
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             'catch errors and pass on the error message
             Throw New System.Exception("Polygon Feature creation failed" & vbCrLf & ex.Message, ex)
         End Try
@@ -939,14 +943,14 @@ Public Class FeatureGeometry
         'set active plane to xyz plane
         Try : eDoc.Planes.GetPlane(Planes.Plane_XYZ).Activate()
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New System.Exception("Unable to activate the XYZ plane")
         End Try
 
         Dim threadRadius As Double
 
         ' The undo transaction and XYZ activation come before this Try. A plane failure therefore
-        ' reaches the caller without the "Turn Thread Feature Failed" prefix, and the transaction
-        ' is not closed.
+        ' reaches the caller without the "Turn Thread Feature Failed" prefix.
         Try
 
             Select Case threadLocation
@@ -995,6 +999,7 @@ Public Class FeatureGeometry
             eDoc.Refresh()
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New System.Exception("Turn Thread Feature Failed" & vbCrLf & ex.Message, ex)
         End Try
 
@@ -1071,6 +1076,7 @@ Public Class FeatureGeometry
             eDoc.CloseUndoTransaction(True)
 
         Catch ex As System.Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New System.Exception("Centerline Drill Feature Failed" & vbCrLf & ex.Message, ex)
         End Try
     End Sub

@@ -56,11 +56,13 @@ Public Class Segmentation
 
                 'Op1 Base Seg to Op2 Check Min Seg
                 Dim interSecs As New List(Of EspritGeometry.ComPoint)
-                ' Only op2's end markers are tested against op1's range, so a pair counts as
-                ' colliding when either end of op2 lies within op1.
+                ' Each operation's end markers are tested against the other's range, so a pair
+                ' counts as colliding when either end of one lies within the other.
                 interSecs.AddRange(util.GetIntersectionPoints(op1.BaseSegment, op2.CheckSegmentMin))
                 'Op1 Base Seg to Op2 Check Max Seg
                 interSecs.AddRange(util.GetIntersectionPoints(op1.BaseSegment, op2.CheckSegmentMax))
+                interSecs.AddRange(util.GetIntersectionPoints(op2.BaseSegment, op1.CheckSegmentMin))
+                interSecs.AddRange(util.GetIntersectionPoints(op2.BaseSegment, op1.CheckSegmentMax))
                 If interSecs.Count > 0 Then collided = True
 
                 If collided Then
@@ -159,6 +161,7 @@ Public Class Segmentation
             Next
 
         Catch ex As Exception
+            eDoc.CloseUndoTransaction(True)
             Throw New Exception("Unable to segment the selected feature" & vbCrLf & ex.Message, ex)
         End Try
 

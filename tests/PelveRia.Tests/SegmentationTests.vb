@@ -22,19 +22,30 @@ Public Class SegmentationTests
     End Sub
 
     <Fact>
+    Public Sub AFailedSegmentationClosesItsUndoStep()
+        Dim library = NewLibrary()
+        Dim doc = CType(PelveRia.Application.EDoc, HostDocument)
+        Dim empty = doc.FeatureChains.Add(doc.GetPoint(0, 5, 0))
+        Assert.ThrowsAny(Of Exception)(Sub() library.Segmentation.SegmentFeature(empty, New List(Of PelveRia.SegmentData) From {New PelveRia.SegmentData(3)}))
+        Assert.Equal(0, doc.UndoDepth)
+    End Sub
+
+    <Fact>
     Public Sub CollidingOperationsAreNamedAndTheirZoneIsDrawn()
         Dim library = NewLibrary()
         Dim doc = CType(PelveRia.Application.EDoc, HostDocument)
         doc.AddOperation(Chain("A", 0, 10, 5), "Groove A")
         doc.AddOperation(Chain("B", 5, 15, 5), "Groove B")
         doc.AddOperation(Chain("C", 20, 25, 5), "Groove C")
+        doc.AddOperation(Chain("D", 19, 26, 5), "Groove D")
         Dim segmentsBefore = doc.Segments.Cast(Of Object).Count
         library.Segmentation.GetCollidingOperations()
         Dim output = CType(PelveRia.Application.EApp, HostApplication).OutputWindow.AllText
         Assert.Contains("Groove A and Groove B Collide", output)
         Assert.DoesNotContain("Groove C Collide", output)
         Assert.Contains("Groove C MinX:20 MaxX:25", output)
-        Assert.Equal(segmentsBefore + 4, doc.Segments.Cast(Of Object).Count)
+        Assert.Contains("Groove C and Groove D Collide", output)
+        Assert.Equal(segmentsBefore + 8, doc.Segments.Cast(Of Object).Count)
     End Sub
 
     <Fact>

@@ -43,6 +43,7 @@ Public Class Connect
             ' is registered.
             .SetValue("FriendlyName", "PelveRia v" & My.Application.Info.Version.ToString)
             .SetValue("Description", "Automation Utilities for Swiss Machining")
+            .Close()
         End With
         addInKey = Nothing
     End Sub
@@ -86,9 +87,9 @@ Public Class Connect
             _commandManager = New CommandManager
         Catch ex As Exception
 
-            ' The exception is not shown or logged. The host keeps running with the add-in partly
+            ' The exception's message is shown. The host keeps running with the add-in partly
             ' set up.
-            XtraMessageBox.Show("PelveRia has failed to load", "AddIn Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            XtraMessageBox.Show("PelveRia has failed to load" & vbCrLf & ex.Message, "AddIn Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

@@ -33,6 +33,7 @@ Partial Friend MustInherit Class cmdPMTab
                 'check that the mode is lathe mode. If not display message explaining.
                 If _edoc.MachiningMode <> EspritConstants.espMachiningMode.espTurningMode Then
                     DevExpress.XtraEditors.XtraMessageBox.Show("Lathe machine setup was not found" & vbNewLine & "This program is designed for lathe setups only")
+                    _edoc = Nothing
                     Return
                 End If
 
@@ -46,6 +47,9 @@ Partial Friend MustInherit Class cmdPMTab
                 ' One tab per caption; a second run activates the existing tab instead of
                 ' creating another form.
                 If tabquery.Count = 0 Then
+                    ' Saved so that closing the form can restore the pane width.
+                    _oldWidth = _eApp.ProjectManager.Width
+
                     'set the icon you want to display
                     _icon = New Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString & "." & tabIcon))
 
@@ -70,8 +74,6 @@ Partial Friend MustInherit Class cmdPMTab
 
                 'update the size to make it display right
                 With _eApp.ProjectManager
-                    ' Saved so that closing the form can restore the pane width.
-                    _oldWidth = .Width
                     ' For example, a 250 pane with pmWidth 300 becomes 300, while a 400 pane
                     ' is left at 400.
                     If .Width < pmWidth Then .Move(.Left, .Top, pmWidth, .Height)
@@ -89,7 +91,8 @@ Partial Friend MustInherit Class cmdPMTab
     End Sub
 
     ''' <summary>
-    ''' Closing the form raises FormClosed, which removes the tab and restores the pane width.
+    ''' Closing the form raises FormClosed, which removes the tab, restores the pane width and ends
+    ''' this subscription until the command runs again.
     ''' </summary>
     Private Sub _edoc_OnMachineModeChange(ByVal MachineMode As EspritConstants.espMachiningMode) Handles _edoc.OnMachineModeChange
         'check that the mode is lathe mode. If not display message explaining.
@@ -105,10 +108,12 @@ Partial Friend MustInherit Class cmdPMTab
         ' The tab is removed by its window handle, so it relies on _pmTab set when the tab was
         ' created.
         _eApp.ProjectManager.PMTabs.Remove(_pmTab.HWND)
+        _icon.Dispose()
+        _edoc = Nothing
 
         'reset the size of the pm window
         With _eApp.ProjectManager
-            ' Restores the width saved on the most recent run of ExecuteCommand.
+            ' Restores the width saved when the tab was created.
             .Move(.Left, .Top, _oldWidth, .Height)
         End With
     End Sub

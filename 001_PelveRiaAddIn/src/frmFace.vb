@@ -313,11 +313,12 @@ Partial Friend Class frmFace
 
     Private Sub edtTopCBDim_Validate()
 
-        ' With no corner break, the dimension is forced to zero. This overwrites whatever value
-        ' the settings binding restored.
+        ' With no corner break, the dimension is forced to zero and its error cleared. This
+        ' overwrites whatever value the settings binding restored.
         If _topCBType = swtCornerBreakType.None Then
             edtTopCBDim.EditValue = "0"
             _topCBDim = 0
+            DxErrorProvider1.SetError(edtTopCBDim, "")
 
         ElseIf Validate_GreaterThanMinRule(DxErrorProvider1, edtTopCBDim, 0, _topCBDim) Then
             Dim maxcb As Double

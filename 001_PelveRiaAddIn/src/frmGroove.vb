@@ -120,12 +120,13 @@ Friend Class frmGroove
     Private Sub saveDefaultValues()
 
         ' The numeric fields here are stored from their backing fields rather than the editor
-        ' text. The face fields below store the raw editor text.
+        ' text; the shared diameter editors from the ID fields while the location is ID. The face
+        ' fields below store the raw editor text.
         My.Settings.frmGroove_edtGrooveWidth = _grooveWidth.ToString
-        My.Settings.frmGroove_edtTopDiam1 = _topDiam1.ToString
+        My.Settings.frmGroove_edtTopDiam1 = If(_grooveLocation = swtGrooveLocation.ID_Groove, _ID_bottomDiam1, _topDiam1).ToString
         My.Settings.frmGroove_edtEnableTopDiam2 = Me.edtEnableTopDiam2.Checked.ToString
-        My.Settings.frmGroove_edtTopDiam2 = _topDiam2.ToString
-        My.Settings.frmGroove_edtBottomDiam = _bottomDiam.ToString
+        My.Settings.frmGroove_edtTopDiam2 = If(_grooveLocation = swtGrooveLocation.ID_Groove, _ID_bottomDiam2, _topDiam2).ToString
+        My.Settings.frmGroove_edtBottomDiam = If(_grooveLocation = swtGrooveLocation.ID_Groove, _ID_topDiam, _bottomDiam).ToString
         My.Settings.frmGroove_edtInnerDiam = Me.edtInnerDiam.EditValue
         My.Settings.frmGroove_edtOuterDiam = Me.edtOuterDiam.EditValue
         My.Settings.frmGroove_edtWall1 = Me.edtWall1.EditValue

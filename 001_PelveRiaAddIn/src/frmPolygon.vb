@@ -287,7 +287,8 @@ Friend Class frmPolygon
     End Sub
     Private Sub edtDepth_Validate()
 
-        If _featureType < 0 Then
+        ' The depth is shown only for Contour features; a hidden depth carries no error.
+        If _featureType <> Properties.swtPolygonType.Contour Then
             DxErrorProvider1.SetError(edtDepth, "")
         Else
             Validate_GreaterThanEqualToMinRule(Me.DxErrorProvider1, Me.edtDepth, 0, _depth)

@@ -237,8 +237,8 @@ Friend Class frmThread
         'Show the threadDB form
         Using selectDBForm As New frmThreadSelect
             'Check if the user selected a value from threadDB
-            If selectDBForm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' A cancelled selection leaves every field unchanged. Only the designation,
+            If selectDBForm.ShowDialog = Windows.Forms.DialogResult.OK AndAlso selectDBForm.Thread IsNot Nothing Then
+                ' A cancelled selection, or an import with no row, leaves every field unchanged. Only the designation,
                 ' diameters and lead are imported, while length, location, offset and
                 ' spindle/turret keep their values.
                 importThreadInfo(selectDBForm.Thread)
@@ -327,6 +327,8 @@ Friend Class frmThread
         Call edtMinorDiam_Validate(False)
 
         Call edtLength_Validate(False)
+
+        Call edtThreadLocation_Validate(False)
 
         Call edtZOffset_Validate(False)
 

@@ -62,9 +62,10 @@ Friend Class frmThreadSelect
     Next
   End Sub
   Private Sub LoadThreads(ByVal threadForm As String)
-    ' Listed names come from the same ThreadTables, so First finds a match for any of them.
+    ' A database that failed to load, or a saved name that no table has, leaves the grid empty.
+    If threadData Is Nothing Then Exit Sub
     Dim selectedThreadTable = From table In threadData.ThreadTables Where (table.Name = threadForm)
-    GridControl1.DataSource = selectedThreadTable.First.Threads
+    GridControl1.DataSource = selectedThreadTable.FirstOrDefault?.Threads
   End Sub
   Private Sub edtThreadForm_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles edtThreadForm.SelectedValueChanged
     LoadThreads(CStr(TryCast(sender, DevExpress.XtraEditors.BaseEdit).EditValue))

@@ -238,9 +238,9 @@ Friend Class frmThread
         Using selectDBForm As New frmThreadSelect
             'Check if the user selected a value from threadDB
             If selectDBForm.ShowDialog = Windows.Forms.DialogResult.OK AndAlso selectDBForm.Thread IsNot Nothing Then
-                ' A cancelled selection, or an import with no row, leaves every field unchanged. Only the designation,
-                ' diameters and lead are imported, while length, location, offset and
-                ' spindle/turret keep their values.
+                ' A cancelled selection, or an import with no row, leaves every field unchanged.
+                ' Only the designation, diameters and lead are imported, while length, location,
+                ' offset and spindle/turret keep their values.
                 importThreadInfo(selectDBForm.Thread)
 
             End If

@@ -115,9 +115,9 @@ namespace EspritHost
         {
             if (!string.IsNullOrEmpty(addInPath)) return addInPath;
             string here = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location);
-            return new[] { Path.Combine(here, "PelveRia.AddIn.dll"), Path.Combine(here, "../../../../../001_PelveRiaAddIn/src/bin/Debug/net48/PelveRia.AddIn.dll") }
+            return new[] { Path.Combine(here, "PelveRia.AddIn.dll"), Path.Combine(here, "../../../../../PelveRia.AddIn/bin/Debug/net48/PelveRia.AddIn.dll") }
                 .Select(Path.GetFullPath).FirstOrDefault(File.Exists)
-                ?? throw new FileNotFoundException("PelveRia.AddIn.dll is neither beside the host nor in 001_PelveRiaAddIn/src/bin/Debug/net48");
+                ?? throw new FileNotFoundException("PelveRia.AddIn.dll is neither beside the host nor in PelveRia.AddIn/bin/Debug/net48");
         }
 
         /// <summary>Loads the add-in, calls OnConnection and raises AfterDocumentOpen; failures go to the output text.</summary>

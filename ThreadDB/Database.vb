@@ -4,7 +4,7 @@ Public Class Database
 
     Private _threadTablePath As String
     Private _allowanceTablePath As String
-    Private _threadTable As List(Of ThreadTable)
+    Private _threadTables As List(Of ThreadTable)
 
     ''' <summary>
     ''' Constructor, default file location for xml database
@@ -12,8 +12,7 @@ Public Class Database
     ''' <param name="espritApplication"></param>
     ''' <remarks></remarks>
     Public Sub New(ByRef espritApplication As Esprit.Application)
-        Dim xmlPath As String = ""
-        xmlPath = espritApplication.Configuration.GetFileDirectory(CType(12, EspritConstants.espFileType))
+        Dim xmlPath As String = espritApplication.Configuration.GetFileDirectory(CType(12, EspritConstants.espFileType))
 
         _threadTablePath = xmlPath + "\UThreadTables.xml"
         _allowanceTablePath = xmlPath + "\UAllowanceTables.xml"
@@ -57,7 +56,7 @@ Public Class Database
     ''' <remarks></remarks>
     Private Sub initThreadTable()
 
-        _threadTable = New System.Collections.Generic.List(Of ThreadTable)
+        _threadTables = New System.Collections.Generic.List(Of ThreadTable)
 
         Dim tdb As XmlDocument = New XmlDocument()
         ' External resources the document refers to, such as DTDs or entities, are not fetched
@@ -71,11 +70,11 @@ Public Class Database
         Dim groupedThreadTables = From threadElement As XmlElement In tdb.ChildNodes(1)
                                   Group threadElement By Key = threadElement.Name Into Group
 
-        For Each tableKey In groupedThreadTables
+        For Each tableGroup In groupedThreadTables
             ' The inline schema element holds no thread rows and is not turned into a table.
-            If tableKey.Key = "xs:schema" Then
+            If tableGroup.Key = "xs:schema" Then
             Else
-                Dim tableName = tableKey.Key
+                Dim tableName = tableGroup.Key
                 ' Restores spaces encoded in XML names, e.g. "Unified_x0020_Fine" becomes "Unified
                 ' Fine".
                 tableName = tableName.Replace("_x0020_", " ")
@@ -90,7 +89,7 @@ Public Class Database
                 Dim info As ThreadInfo
 
                 ' Each element with this tag name is one thread in the table.
-                For Each threadElement As XmlElement In tableKey.Group
+                For Each threadElement As XmlElement In tableGroup.Group
                     info = New ThreadInfo
 
                     For Each threadDetail As XmlElement In threadElement.ChildNodes
@@ -143,7 +142,7 @@ Public Class Database
                     threadTbl.Threads.Add(info)
                 Next
 
-                _threadTable.Add(threadTbl)
+                _threadTables.Add(threadTbl)
             End If
 
         Next
@@ -160,7 +159,7 @@ Public Class Database
         Get
             ' This returns the internal list itself, so changes made by callers change the
             ' database's tables.
-            Return _threadTable
+            Return _threadTables
         End Get
     End Property
 

@@ -52,8 +52,8 @@ Public Class FeatureGeometry
             Dim topEdge, rightEdge As Esprit.GraphicObject
             If topCornerBreakType = Properties.swtCornerBreakType.Chamfer Then
                 ' X holds the axial position and Y the radius. Both break types end at (zeroOffset
-                ' − d, topRadius1) and (zeroOffset, topRadius1 − d), so the joining segments at
-                ' 92–96 do not depend on break type.
+                ' − d, topRadius1) and (zeroOffset, topRadius1 − d), so the segments that join the
+                ' edges in the chain below do not depend on break type.
                 pei1 = eDoc.GetPoint(zeroOffset - topCornerBreakDim, topRadius1, 0)
                 pei2 = eDoc.GetPoint(zeroOffset, topRadius1 - topCornerBreakDim, 0)
                 seg1 = eDoc.GetSegment(pei1, pei2)
@@ -66,7 +66,7 @@ Public Class FeatureGeometry
                 pei1 = eDoc.GetPoint(zeroOffset - topCornerBreakDim, topRadius1 - topCornerBreakDim, 0)
                 arc1 = eDoc.GetArc(pei1, topCornerBreakDim, Math.PI / 2, 0.0)
                 ' After the reversal the arc must run like the chamfer, ending on the groove wall
-                ' at X = zeroOffset, because 92 joins the top edge's end point to the left wall.
+                ' at X = zeroOffset, because the chain joins the top edge's end point to the left wall.
                 arc1.ReverseDirection()
                 topEdge = arc1
                 ' The arc centre is at zeroOffset + width + d, so the right wall lands at
@@ -114,17 +114,17 @@ Public Class FeatureGeometry
                 .Name = "Turn OD Groove"
                 .Color = System.Drawing.Color.Blue.ToRGB
 
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Turn Grooving", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", "OD", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Width", "", width, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Description", "", "Turn Grooving", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Type of Work", "", "OD", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Width", "", width, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
                 ' Depth is measured from the higher top radius. Tops of 10 and 9.5 with a floor at
                 ' 8 give 2.0.
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Depth", "", Math.Max(topRadius1, topRadius2) - bottomRadius, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Top Corner Break Size", "", topCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Bottom Corner Break Size", "", bottomCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Depth", "", Math.Max(topRadius1, topRadius2) - bottomRadius, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Top Corner Break Size", "", topCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Bottom Corner Break Size", "", bottomCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
                 ' The break types are stored as their numeric enum value with a Double type.
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Top Corner Break Type", "", topCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Bottom Corner Break Type", "", bottomCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Top Corner Break Type", "", topCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Bottom Corner Break Type", "", bottomCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
 
             End With
 
@@ -225,16 +225,16 @@ Public Class FeatureGeometry
                 .Color = System.Drawing.Color.Blue.ToRGB
                 .Layer = eDoc.Layers.GetLayer("Turn Grooving", True)
 
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Turn Grooving", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", "ID", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Width", "", width, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Description", "", "Turn Grooving", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Type of Work", "", "ID", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Width", "", width, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
                 ' Depth runs from the floor to the higher bore radius. A floor of 6 with bores of
                 ' 4 and 4.2 gives 1.8.
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Depth", "", topRadius - Math.Max(bottomRadius1, bottomRadius2), EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Top Corner Break Size", "", topCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Bottom Corner Break Size", "", bottomCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Top Corner Break Type", "", topCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Bottom Corner Break Type", "", bottomCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Depth", "", topRadius - Math.Max(bottomRadius1, bottomRadius2), EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Top Corner Break Size", "", topCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Bottom Corner Break Size", "", bottomCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Top Corner Break Type", "", topCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Bottom Corner Break Type", "", bottomCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
 
             End With
 
@@ -336,15 +336,15 @@ Public Class FeatureGeometry
                 .Color = System.Drawing.Color.Blue.ToRGB
                 .Layer = eDoc.Layers.GetLayer("Turn Grooving", True)
 
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Turn Grooving", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", "Face", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Width", "", grooveWidth, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Description", "", "Turn Grooving", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Type of Work", "", "Face", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Width", "", grooveWidth, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
                 ' Depth is the deeper of the two walls: walls of 3 and 2.5 give 3.
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Depth", "", Math.Max(wall1, wall2), EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Top Corner Break Size", "", topCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Bottom Corner Break Size", "", bottomCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Top Corner Break Type", "", topCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Bottom Corner Break Type", "", bottomCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Depth", "", Math.Max(wall1, wall2), EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Top Corner Break Size", "", topCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Bottom Corner Break Size", "", bottomCornerBreakDim, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Top Corner Break Type", "", topCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Bottom Corner Break Type", "", bottomCornerBreakType, EspritConstants.espPropertyType.espPropertyTypeDouble, "CAD Feature")
 
             End With
 
@@ -416,11 +416,11 @@ Public Class FeatureGeometry
                 If featureType = Properties.swtFaceFeatureType.Face Then
                     .Name = "Turn Face"
                     .Layer = eDoc.Layers.GetLayer("Turn Face", True)
-                    CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Turn Face", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    .CustomProperties.SetCustomProperty("Description", "", "Turn Face", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                 Else
                     .Name = "Turn Cut Off"
                     .Layer = eDoc.Layers.GetLayer("Turn Cut Off", True)
-                    CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Turn Cut Off", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    .CustomProperties.SetCustomProperty("Description", "", "Turn Cut Off", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                 End If
                 .Color = System.Drawing.Color.Blue.ToRGB
             End With
@@ -464,10 +464,10 @@ Public Class FeatureGeometry
                 ' 2·zOffset − X. A wall at zOffset + 2 moves to zOffset − 2, while the start at
                 ' zOffset stays where it is.
                 selectionSet.Symmetry(eDoc.GetSegment(eDoc.GetPoint(zOffset, 0, 0), eDoc.GetPoint(zOffset, 1, 0)), False)
-                CType(CType(ObjectToMove, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                CType(ObjectToMove, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             Else
                 'no symmetry needed, but need to add spindle info to customproperty
-                CType(CType(ObjectToMove, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                CType(ObjectToMove, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             End If
         Else 'top or bottom
             If (spindleTurretPosition = Properties.swtSpindleTurretPosition.Left_UnderSpindle) OrElse (spindleTurretPosition = Properties.swtSpindleTurretPosition.Right_OverSpindle) Then
@@ -477,10 +477,10 @@ Public Class FeatureGeometry
                 ' feature away from X = zOffset, and the mirror line would then no longer pass
                 ' through it.
                 selectionSet.Symmetry(eDoc.GetSegment(eDoc.GetPoint(zOffset, 0, 0), eDoc.GetPoint(zOffset, 1, 0)), False)
-                CType(CType(ObjectToMove, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                CType(ObjectToMove, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             Else
                 'no symmetry needed, but need to add spindle info to customproperty
-                CType(CType(ObjectToMove, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                CType(ObjectToMove, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             End If
             ' This turn runs after the spindle tag for every position in this branch. A 180° turn
             ' about Y sends (x, y, z) to (−x, y, −z), so a start at X = 5 ends at X = −5.
@@ -716,8 +716,8 @@ Public Class FeatureGeometry
             .Color = System.Drawing.Color.Blue.ToRGB
             .Layer = eDoc.Layers.GetLayer("Mill Polygon", True)
 
-            CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Mill Polygon", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-            CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", Properties.swtPolygonType.Contour.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+            .CustomProperties.SetCustomProperty("Description", "", "Mill Polygon", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+            .CustomProperties.SetCustomProperty("Type of Work", "", Properties.swtPolygonType.Contour.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
 
         End With
 
@@ -727,7 +727,7 @@ Public Class FeatureGeometry
         selectionSet.Clear()
         selectionSet.Add(oFTPersistent)
         ' The base angle is given in degrees: 15 becomes 0.2618 rad.
-        selectionSet.Rotate(EspritAxis.Axis_X, baseAngle * (Math.PI / 180), 0)
+        selectionSet.Rotate(EspritAxis.Axis_X, baseAngle * Conversions.ToRadians, 0)
 
         If position = Properties.swtSpindleTurretPosition.Forward_OverSpindle Or _
             position = Properties.swtSpindleTurretPosition.Left_UnderSpindle Then
@@ -749,18 +749,18 @@ Public Class FeatureGeometry
             position = Properties.swtSpindleTurretPosition.Back_UnderSpindle Then
                 'Turret is above spindle, so rotate 180 degrees about y-axis
                 selectionSet.Rotate(eDoc.GetSegment(eDoc.GetPoint(zOffset, 0, 0), eDoc.GetPoint(zOffset, 1, 0)), Math.PI)
-                CType(CType(oFTPersistent, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                oFTPersistent.CustomProperties.SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             Else 'main spindle level with turret-no need to rotate; main spindle is below turret
-                CType(CType(oFTPersistent, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                oFTPersistent.CustomProperties.SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             End If
 
         Else 'spindle is vertical - line/face style
             Select Case position
                 Case Properties.swtSpindleTurretPosition.Left_UnderSpindle, Properties.swtSpindleTurretPosition.Right_OverSpindle 'need to rotate 180 degrees about y-axis
                     selectionSet.Rotate(eDoc.GetSegment(eDoc.GetPoint(zOffset, 0, 0), eDoc.GetPoint(zOffset, 1, 0)), Math.PI)
-                    CType(CType(oFTPersistent, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    oFTPersistent.CustomProperties.SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                 Case Else 'no need to rotate
-                    CType(CType(oFTPersistent, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    oFTPersistent.CustomProperties.SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             End Select
             selectionSet.Rotate(EspritAxis.Axis_Y, Math.PI)
 
@@ -815,9 +815,9 @@ Public Class FeatureGeometry
             .Color = System.Drawing.Color.Blue.ToRGB
             .Layer = eDoc.Layers.GetLayer("Mill Polygon", True)
 
-            CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Reverse", "", False, EspritConstants.espPropertyType.espPropertyTypeBoolean, "CAD Feature")
-            CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Mill Polygon", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-            CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", featureType.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+            .CustomProperties.SetCustomProperty("Reverse", "", False, EspritConstants.espPropertyType.espPropertyTypeBoolean, "CAD Feature")
+            .CustomProperties.SetCustomProperty("Description", "", "Mill Polygon", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+            .CustomProperties.SetCustomProperty("Type of Work", "", featureType.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
 
         End With
 
@@ -835,7 +835,7 @@ Public Class FeatureGeometry
 
             'Simple correction for setup 8a dwv13352
             rotationDirection = 1
-            ' The chain is reversed and the base angle negated before the copy step at 760, so
+            ' The chain is reversed and the base angle negated before the copy step below, so
             ' every copied side inherits both. With baseAngle 30 these positions turn by −30°
             ' (−0.5236 rad).
             If position = Properties.swtSpindleTurretPosition.Forward_OverSpindle Or _
@@ -844,7 +844,7 @@ Public Class FeatureGeometry
                 rotationDirection = -1
             End If
 
-            .Rotate(EspritAxis.Axis_X, rotationDirection * baseAngle * (Math.PI / 180), 0)
+            .Rotate(EspritAxis.Axis_X, rotationDirection * baseAngle * Conversions.ToRadians, 0)
 
             'make copies of the side to add
             .AddCopiesToSelectionSet = True 'next time that selectionset.add is used, make copies of the object
@@ -862,24 +862,24 @@ Public Class FeatureGeometry
                 If (position = Properties.swtSpindleTurretPosition.Forward_OverSpindle) OrElse (position = Properties.swtSpindleTurretPosition.Back_UnderSpindle) Then
                     'turret is underneath spindle, so perform the Ptop symmetry
                     .Rotate(eDoc.GetSegment(eDoc.GetPoint(zOffset, 0, 0), eDoc.GetPoint(zOffset, 1, 0)), Math.PI)
-                    For Each obj As Object In selectionSet
-                        CType(CType(obj, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    For Each feature As Object In selectionSet
+                        CType(feature, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                     Next
                 Else 'no symmetry needed, but need to add spindle info to customproperty
-                    For Each obj As Object In selectionSet
-                        CType(CType(obj, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    For Each feature As Object In selectionSet
+                        CType(feature, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                     Next
                 End If
             Else '''''''' top or bottom  - x-mill or y-mill spindles
                 If (position = Properties.swtSpindleTurretPosition.Left_UnderSpindle) OrElse (position = Properties.swtSpindleTurretPosition.Right_OverSpindle) Then
                     'turret is underneath spindle, so perform the Ptop symmetry
                     .Rotate(eDoc.GetSegment(eDoc.GetPoint(zOffset, 0, 0), eDoc.GetPoint(zOffset, 1, 0)), Math.PI)
-                    For Each obj As Object In selectionSet
-                        CType(CType(obj, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    For Each feature As Object In selectionSet
+                        CType(feature, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Sub", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                     Next
                 Else 'no symmetry needed, but need to add spindle info to customproperty
-                    For Each obj As Object In selectionSet
-                        CType(CType(obj, Esprit.IFeature).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                    For Each feature As Object In selectionSet
+                        CType(feature, Esprit.IFeature).CustomProperties.SetCustomProperty("Spindle", "", "Main", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                     Next
                 End If
                 .Rotate(EspritAxis.Axis_Y, Math.PI)
@@ -890,14 +890,14 @@ Public Class FeatureGeometry
 
                 ' For MillOscillateSingle, every second chain in set order is reversed and tagged
                 ' Reverse = True: with 4 sides, sides 2 and 4 flip. The tag records only this
-                ' alternation, not the reversal done at 752.
+                ' alternation, not the reversal done above.
                 Dim altRevStatus As Boolean = False
                 For Each objectGraphic As Esprit.GraphicObject In selectionSet
                     If objectGraphic.TypeName = "FeatureChain" Then
                         If altRevStatus Then
                             CType(objectGraphic, Esprit.FeatureChain).Reverse()
                         End If
-                        CType(CType(objectGraphic, Esprit.FeatureChain).CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Reverse", "", altRevStatus, EspritConstants.espPropertyType.espPropertyTypeBoolean, "CAD Feature")
+                        CType(objectGraphic, Esprit.FeatureChain).CustomProperties.SetCustomProperty("Reverse", "", altRevStatus, EspritConstants.espPropertyType.espPropertyTypeBoolean, "CAD Feature")
                         If altRevStatus = False Then altRevStatus = True Else altRevStatus = False
                     End If
                 Next
@@ -919,8 +919,8 @@ Public Class FeatureGeometry
             With ft1
                 .Name = "Mill Polygon"
                 .Layer = eDoc.Layers.GetLayer("Mill Polygon", True)
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Mill Polygon", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", featureType.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Description", "", "Mill Polygon", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Type of Work", "", featureType.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             End With
 
             eDoc.SelectionSets.Remove(.Name)
@@ -972,22 +972,20 @@ Public Class FeatureGeometry
                 .Name = String.Format("Turn Thread ({0})", designation)
                 .Color = System.Drawing.Color.Blue.ToRGB
 
-                ' If CustomProperties is not EspritProperties.CustomProperties, TryCast yields
-                ' Nothing and the call throws NullReferenceException, which the Catch wraps.
-                TryCast(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Designation", "", designation, EspritConstants.espPropertyType.espPropertyTypeString, "Thread")
-                TryCast(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Nominal Diameter", "", nomDiam, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
-                TryCast(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Lead", "", lead, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
-                TryCast(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Major Diameter", "", majorDiam, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
-                TryCast(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Minor Diameter", "", minorDiam, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
-                TryCast(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Location", "", threadLocation.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "Thread")
+                .CustomProperties.SetCustomProperty("Designation", "", designation, EspritConstants.espPropertyType.espPropertyTypeString, "Thread")
+                .CustomProperties.SetCustomProperty("Nominal Diameter", "", nomDiam, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
+                .CustomProperties.SetCustomProperty("Lead", "", lead, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
+                .CustomProperties.SetCustomProperty("Major Diameter", "", majorDiam, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
+                .CustomProperties.SetCustomProperty("Minor Diameter", "", minorDiam, EspritConstants.espPropertyType.espPropertyTypeDouble, "Thread")
+                .CustomProperties.SetCustomProperty("Location", "", threadLocation.ToString, EspritConstants.espPropertyType.espPropertyTypeString, "Thread")
 
                 .Layer = eDoc.Layers.GetLayer("Turn Threading", True)
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Turn Threading", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Description", "", "Turn Threading", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                 Select Case threadLocation
                     Case Properties.swtThreadLocation.ID
-                        CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", "ID", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                        .CustomProperties.SetCustomProperty("Type of Work", "", "ID", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                     Case Properties.swtThreadLocation.OD
-                        CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Type of Work", "", "OD", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                        .CustomProperties.SetCustomProperty("Type of Work", "", "OD", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
                 End Select
 
             End With
@@ -1033,7 +1031,7 @@ Public Class FeatureGeometry
             End Try
 
             'Adjust depth for RADIUS flag and bottom angle
-            If Not tipIncluded And bottomAngle < 180 Then depth += diameter / 2.0 / Math.Tan(bottomAngle / 2.0 * (Math.PI / 180))
+            If Not tipIncluded And bottomAngle < 180 Then depth += diameter / 2.0 / Math.Tan(bottomAngle / 2.0 * Conversions.ToRadians)
 
 
             'create the drill points
@@ -1051,7 +1049,7 @@ Public Class FeatureGeometry
                 ' more add nothing.
                 .Depth = depth
                 ' BottomAngle is stored in radians: 118° becomes 2.0595.
-                .BottomAngle = bottomAngle * (Math.PI / 180)
+                .BottomAngle = bottomAngle * Conversions.ToRadians
                 .ChamferAngle = Math.PI / 2
                 ' For any other break type, ChamferDiameter is not set and cornerBreakDiameter is
                 ' ignored.
@@ -1063,7 +1061,7 @@ Public Class FeatureGeometry
                 ' with the point. Its axes are the same as the contour mill plane, normal along
                 ' −X.
                 .Plane = workingPlane
-                CType(.CustomProperties, EspritProperties.CustomProperties).SetCustomProperty("Description", "", "Centerline Drill", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
+                .CustomProperties.SetCustomProperty("Description", "", "Centerline Drill", EspritConstants.espPropertyType.espPropertyTypeString, "CAD Feature")
             End With
 
             'move the feature to the correct spindle/turret

@@ -33,15 +33,15 @@ Public Class Segmentation
         Dim util As New EspritGeometryRoutines.GeoUtility
         Dim opp As OperationAnalyzer
         ' Suppressed operations are skipped, so they are neither listed nor tested.
-        For Each obj As Object In eDoc.Operations
-            If CType(obj, Esprit.Operation).Suppress Then
+        For Each operation As Object In eDoc.Operations
+            If CType(operation, Esprit.Operation).Suppress Then
                 'Skip suppressed operations
                 Continue For
             End If
-            opp = New OperationAnalyzer(obj)
+            opp = New OperationAnalyzer(operation)
             list.Add(opp)
 
-            Application.EApp.OutputWindow.Text(obj.Name & " MinX:" & opp.MinX & " MaxX:" & opp.MaxX & vbCrLf)
+            Application.EApp.OutputWindow.Text(operation.Name & " MinX:" & opp.MinX & " MaxX:" & opp.MaxX & vbCrLf)
 
         Next
 
@@ -52,8 +52,6 @@ Public Class Segmentation
             For j = i + 1 To list.Count - 1
                 Dim op2 = list(j)
 
-                Dim collided As Boolean = False
-
                 'Op1 Base Seg to Op2 Check Min Seg
                 Dim interSecs As New List(Of EspritGeometry.ComPoint)
                 ' Each operation's end markers are tested against the other's range, so a pair
@@ -63,9 +61,7 @@ Public Class Segmentation
                 interSecs.AddRange(util.GetIntersectionPoints(op1.BaseSegment, op2.CheckSegmentMax))
                 interSecs.AddRange(util.GetIntersectionPoints(op2.BaseSegment, op1.CheckSegmentMin))
                 interSecs.AddRange(util.GetIntersectionPoints(op2.BaseSegment, op1.CheckSegmentMax))
-                If interSecs.Count > 0 Then collided = True
-
-                If collided Then
+                If interSecs.Count > 0 Then
                     Application.EApp.OutputWindow.Text(op1.Operation.Name & " and " & op2.Operation.Name & " Collide" & vbCrLf)
 
                     GetSegmentZone(op1, op2)
@@ -80,28 +76,28 @@ Public Class Segmentation
         ' lies more than one width beyond that start. For example, MinX 2 and 3 with MaxX 5 gives
         ' lines at X=3 and X=3.6.
         Dim width = 0.6#
-        Dim x0, minZ, x1 As Double
+        Dim x0, halfHeight, x1 As Double
         x0 = Math.Max(op1.MinX, op2.MinX)
         ' Lines reach 10% past the bar diameter on each side, so a diameter of 20 gives Y from -22
         ' to 22.
-        minZ = eDoc.LatheMachineSetup.BarDiameter + eDoc.LatheMachineSetup.BarDiameter * 0.1
+        halfHeight = eDoc.LatheMachineSetup.BarDiameter + eDoc.LatheMachineSetup.BarDiameter * 0.1
 
         Dim xmax = Math.Max(op1.MaxX, op2.MaxX)
 
         If xmax - x0 > width Then
-            Dim direct As Esprit.Segment = eDoc.Segments.Add(eDoc.GetPoint(x0, -minZ, 0), eDoc.GetPoint(x0, minZ, 0))
-            direct.Color = System.Drawing.Color.Purple.ToRGB
+            Dim l1 As Esprit.Segment = eDoc.Segments.Add(eDoc.GetPoint(x0, -halfHeight, 0), eDoc.GetPoint(x0, halfHeight, 0))
+            l1.Color = System.Drawing.Color.Purple.ToRGB
 
             x1 = x0 + width
 
-            Dim l2 As Esprit.Segment = eDoc.Segments.Add(eDoc.GetPoint(x1, -minZ, 0), eDoc.GetPoint(x1, minZ, 0))
+            Dim l2 As Esprit.Segment = eDoc.Segments.Add(eDoc.GetPoint(x1, -halfHeight, 0), eDoc.GetPoint(x1, halfHeight, 0))
             l2.Color = System.Drawing.Color.Purple.ToRGB
 
-            ' l3 joins the midpoints at Y=0 and l4 joins the start points at Y=-minZ.
-            Dim l3 As Esprit.Segment = eDoc.Segments.Add(direct.Extremity(EspritConstants.espExtremityType.espExtremityMiddle), l2.Extremity(EspritConstants.espExtremityType.espExtremityMiddle))
+            ' l3 joins the midpoints at Y=0 and l4 joins the start points at Y=-halfHeight.
+            Dim l3 As Esprit.Segment = eDoc.Segments.Add(l1.Extremity(EspritConstants.espExtremityType.espExtremityMiddle), l2.Extremity(EspritConstants.espExtremityType.espExtremityMiddle))
             l3.Color = System.Drawing.Color.Purple.ToRGB
 
-            Dim l4 As Esprit.Segment = eDoc.Segments.Add(direct.Extremity(EspritConstants.espExtremityType.espExtremityStart), l2.Extremity(EspritConstants.espExtremityType.espExtremityStart))
+            Dim l4 As Esprit.Segment = eDoc.Segments.Add(l1.Extremity(EspritConstants.espExtremityType.espExtremityStart), l2.Extremity(EspritConstants.espExtremityType.espExtremityStart))
             l4.Color = System.Drawing.Color.Purple.ToRGB
 
             eDoc.Refresh()
@@ -133,22 +129,22 @@ Public Class Segmentation
             ' The array is read again after splitting, so it holds the split pieces.
             Dim segs = feature.GetGOArray
             Dim isStart As Boolean = True
-            Dim cone As Esprit.FeatureChain = Nothing
+            Dim chain As Esprit.FeatureChain = Nothing
 
             Dim idx = 1
             For Each go As Esprit.GraphicObject In segs
                 If isStart Then
-                    cone = eDoc.FeatureChains.Add(go.GetStartPoint)
-                    cone.Add(go)
-                    cone.Name = idx & "_" & feature.Name
-                    cone.Layer = feature.Layer
-                    cone.Color = feature.Color
+                    chain = eDoc.FeatureChains.Add(go.GetStartPoint)
+                    chain.Add(go)
+                    chain.Name = idx & "_" & feature.Name
+                    chain.Layer = feature.Layer
+                    chain.Color = feature.Color
                     ' Each new chain takes its layer, color and custom properties from the source
                     ' chain.
-                    feature.CustomProperties.Copy(cone.CustomProperties)
+                    feature.CustomProperties.Copy(chain.CustomProperties)
                     isStart = False
                 Else
-                    cone.Add(go)
+                    chain.Add(go)
                 End If
 
                 ' A piece ending at a split point closes the current chain. For example, two cuts

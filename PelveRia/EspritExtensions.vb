@@ -85,8 +85,7 @@ Module EspritExtensions
                     Return ss
                 End If
             End If
-            ss = SelectionSets.Add(Name)
-            Return ss
+            Return SelectionSets.Add(Name)
         Catch ex As Exception
             Throw New Exception("Ext.SelectionSets.Add Had an error", ex)
         End Try
@@ -571,8 +570,7 @@ Module EspritExtensions
                 Return Add(Planes, pindex + 1)
             Catch ex As Exception
                 'not in the collection, so create a new plane
-                Dim pl As Plane = Planes.Add(planename)
-                Return pl
+                Return Planes.Add(planename)
             End Try
 
         Catch ex As Exception

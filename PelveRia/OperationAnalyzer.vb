@@ -99,10 +99,10 @@ Public Class OperationAnalyzer
                 Dim pt As EspritGeometry.ComPoint
 
                 'Check startpos
-                pt = geo.getstartpoint
+                pt = geo.GetStartPoint
                 If pt IsNot Nothing Then xpos.Add(pt.X)
                 'Check endpos
-                pt = geo.getendpoint
+                pt = geo.GetEndPoint
                 If pt IsNot Nothing Then xpos.Add(pt.X)
             Next
 
@@ -116,12 +116,11 @@ Public Class OperationAnalyzer
     End Sub
 
     Private Sub ApplyToolOffsets()
-        Dim obj = _operation.Technology
-        Dim type = obj.GetType
+        Dim technology = _operation.Technology
         ' Only grooving technology gets an offset step; other technologies keep the raw toolpath
         ' range.
-        If type Is GetType(EspritTechnology.TechLatheGroove1) Then
-            Dim tech = TryCast(obj, EspritTechnology.TechLatheGroove1)
+        If technology.GetType Is GetType(EspritTechnology.TechLatheGroove1) Then
+            Dim tech = TryCast(technology, EspritTechnology.TechLatheGroove1)
             ApplyToolOffsets_TechLatheGroove1(tech)
         End If
     End Sub

@@ -1,6 +1,5 @@
 Imports Microsoft.Win32
 Imports System.Runtime.InteropServices
-Imports PelveRia.Api
 Imports DevExpress.XtraEditors
 
 ''' <summary>
@@ -79,7 +78,7 @@ Public Class Connect
 
             ' This only sets the culture for resource lookups. Number parsing and formatting still
             ' follow the thread culture.
-            My.Resources.Resources.Culture = ESPRITResouceUtility.GetCultureFromEspLangauge(CType(CallingApplication.Configuration.Language, EspritConstants.espLanguage))
+            My.Resources.Resources.Culture = ESPRITResouceUtility.GetCultureFromEspLanguage(CType(CallingApplication.Configuration.Language, EspritConstants.espLanguage))
             ' _eApp must be set before Application is built from it. If any step fails, the later
             ' fields stay Nothing.
             _eApp = CType(CallingApplication, Esprit.Application)

@@ -6,13 +6,12 @@ Class ESPRITResouceUtility
    ''' Maps the host's language to a culture for resource lookups. Languages not listed fall back to
    ''' English.
    ''' </summary>
-   Friend Shared Function GetCultureFromEspLangauge(ByVal EspritLanguageId As EspritConstants.espLanguage) As CultureInfo
+   Friend Shared Function GetCultureFromEspLanguage(ByVal EspritLanguageId As EspritConstants.espLanguage) As CultureInfo
         Select Case EspritLanguageId
             Case espLanguage.espEnglish
                 Return New CultureInfo(CultureLCID.English)
             Case espLanguage.espFrench
-                ' VB identifiers are case-insensitive, so "french" resolves to French.
-                Return New CultureInfo(CultureLCID.french)
+                Return New CultureInfo(CultureLCID.French)
             Case espLanguage.espItalian
                 Return New CultureInfo(CultureLCID.Italian)
             Case espLanguage.espCzech
@@ -26,7 +25,7 @@ Class ESPRITResouceUtility
             Case espLanguage.espChinese_Taiwan
                 Return New CultureInfo(CultureLCID.Chinese_Taiwan)
             Case espLanguage.espChinese_PeoplesRepublicofChina
-                Return New CultureInfo(CultureLCID.Chinese_PeoplesReFriendofChina)
+                Return New CultureInfo(CultureLCID.Chinese_PeoplesRepublicofChina)
             Case espLanguage.espPolish
                 Return New CultureInfo(CultureLCID.Polish)
             Case espLanguage.espGerman
@@ -49,7 +48,7 @@ Class ESPRITResouceUtility
         Czech = &H5
         French = &HC
         Chinese_Taiwan = &H404
-        Chinese_PeoplesReFriendofChina = &H804
+        Chinese_PeoplesRepublicofChina = &H804
         German = &H7
         Italian = &H10
         Japanese = &H11

@@ -41,7 +41,7 @@ Friend MustInherit Class AddInCommand
     End Property
 
 
-    Friend Sub InitilizeCommand(ByRef ToolBar As Esprit.ToolBar)
+    Friend Sub InitializeCommand(ByRef ToolBar As Esprit.ToolBar)
         ' A missing toolbar leaves the command uninitialized, so a later call can try again.
         If ToolBar Is Nothing Then Return
 
@@ -65,14 +65,14 @@ Friend MustInherit Class AddInCommand
 
     Private Sub CreateToolbarButton()
         'create a toolbar button
-        Dim iMage As String
+        Dim largeIcon As String
         ' An empty large icon falls back to the small icon.
         If iconLarge = "" Then
-            iMage = iconSmall
+            largeIcon = iconSmall
         Else
-            iMage = iconLarge
+            largeIcon = iconLarge
         End If
-        m_ToolBarHelper.AddToolbarButton(mToolBar, name, CommandID, iconSmall, iMage)
+        m_ToolBarHelper.AddToolbarButton(mToolBar, name, CommandID, iconSmall, largeIcon)
     End Sub
 
     Friend ReadOnly Property _eApp() As Esprit.Application

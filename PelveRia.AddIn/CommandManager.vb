@@ -23,7 +23,7 @@ Partial Class CommandManager
     ''' </summary>
     Private Sub InitializeCommands()
         For Each command As AddInCommand In commandList
-            If Not command.Initialized Then command.InitilizeCommand(_toolBar)
+            If Not command.Initialized Then command.InitializeCommand(_toolBar)
         Next
     End Sub
 

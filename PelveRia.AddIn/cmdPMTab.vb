@@ -51,7 +51,7 @@ Partial Friend MustInherit Class cmdPMTab
                     _oldWidth = _eApp.ProjectManager.Width
 
                     'set the icon you want to display
-                    _icon = New Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString & "." & tabIcon))
+                    _icon = New Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & tabIcon))
 
                     'instantiate and initialize the form
                     form = InstantiateForm()

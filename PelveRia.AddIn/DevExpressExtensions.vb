@@ -105,9 +105,9 @@ Module DevExpressExtensions
     End Function
 
     ''' <summary>
-    ''' Here min is the upper limit: val &lt; min passes, and a value equal to min fails.
+    ''' val &lt; max passes, and a value equal to max fails.
     ''' </summary>
-    <Runtime.CompilerServices.Extension()> Friend Function Validate_LessThanMinRule(ByVal DxErrorProvider As DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider, ByVal control As BaseEdit, ByVal min As Double, Optional ByRef result As Double = Nothing) As Boolean
+    <Runtime.CompilerServices.Extension()> Friend Function Validate_LessThanMinRule(ByVal DxErrorProvider As DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider, ByVal control As BaseEdit, ByVal max As Double, Optional ByRef result As Double = Nothing) As Boolean
         Try
             Dim parser As New MathParser
             SetParserExpression(control, parser)
@@ -115,11 +115,11 @@ Module DevExpressExtensions
             control.EditValue = val
             result = val
 
-            If val < min Then
+            If val < max Then
                 DxErrorProvider.SetError(control, "")
                 Return True
             Else
-                DxErrorProvider.SetError(control, "Please enter a value less than " & min.ToString, DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
+                DxErrorProvider.SetError(control, "Please enter a value less than " & max.ToString, DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
                 Return False
             End If
         Catch ex As Exception
@@ -129,9 +129,9 @@ Module DevExpressExtensions
     End Function
 
     ''' <summary>
-    ''' Here min is the upper limit, and it is inclusive.
+    ''' val &lt;= max passes: the upper limit is inclusive.
     ''' </summary>
-    <Runtime.CompilerServices.Extension()> Friend Function Validate_LessThanEqualToMinRule(ByVal DxErrorProvider As DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider, ByVal control As BaseEdit, ByVal min As Double, Optional ByRef result As Double = Nothing) As Boolean
+    <Runtime.CompilerServices.Extension()> Friend Function Validate_LessThanEqualToMinRule(ByVal DxErrorProvider As DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider, ByVal control As BaseEdit, ByVal max As Double, Optional ByRef result As Double = Nothing) As Boolean
         Try
             Dim parser As New MathParser
             SetParserExpression(control, parser)
@@ -139,11 +139,11 @@ Module DevExpressExtensions
             control.EditValue = val
             result = val
 
-            If val <= min Then
+            If val <= max Then
                 DxErrorProvider.SetError(control, "")
                 Return True
             Else
-                DxErrorProvider.SetError(control, "Please enter a value less than or equal to " & min.ToString, DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
+                DxErrorProvider.SetError(control, "Please enter a value less than or equal to " & max.ToString, DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
                 Return False
             End If
         Catch ex As Exception

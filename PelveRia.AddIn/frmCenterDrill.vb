@@ -42,7 +42,7 @@ Public Class frmCenterDrill
             End Try
         End If
     End Sub
-    Private Sub frmGroove_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCenterDrill_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             addTabbingSupport()
             bindControlValues()
@@ -51,7 +51,7 @@ Public Class frmCenterDrill
         End Try
     End Sub
 
-    Private Sub frmGroove_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmCenterDrill_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' KeyPress arguments carry no modifier state, so Shift is tracked on both key down and key
         ' up for the Tab handler.
         Me._keyShift = e.Shift
@@ -62,7 +62,7 @@ Public Class frmCenterDrill
         End If
     End Sub
 
-    Private Sub frmGroove_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmCenterDrill_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Me._keyShift = e.Shift
     End Sub
 
@@ -138,17 +138,17 @@ Public Class frmCenterDrill
     ''' the highest. Returns Nothing when no control qualifies.
     ''' </summary>
     Protected Friend Function FocusPrevControl(ByVal currentTabIndex As Integer) As Control
-        Dim nextControl = From prevControl As Control In LayoutControl1.Controls _
+        Dim prevControls = From prevControl As Control In LayoutControl1.Controls _
                             Where prevControl.TabIndex < currentTabIndex And (prevControl.TabStop = True Or prevControl.Parent.TabStop = True) _
                                     And prevControl.Visible = True And prevControl.GetType().ToString <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer" _
                             Select prevControl _
                             Order By prevControl.TabIndex Descending _
                             Take 1
 
-        If nextControl.Count = 1 Then
-            nextControl.First().Focus()
-            nextControl.First().TrySelectAll
-            Return nextControl.First()
+        If prevControls.Count = 1 Then
+            prevControls.First().Focus()
+            prevControls.First().TrySelectAll
+            Return prevControls.First()
         Else
             Dim lastControl = From theControl As Control In LayoutControl1.Controls _
                               Where (theControl.TabStop = True Or theControl.Parent.TabStop = True) And theControl.Visible = True _

@@ -136,7 +136,7 @@ Partial Friend Class frmFace
 
 #Region "Form Event Handling"
 
-    Private Sub frmGroove_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFace_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             addTabbingSupport()
@@ -197,27 +197,27 @@ Partial Friend Class frmFace
     End Function
 
     Protected Friend Function FocusPrevControl(ByVal currentTabIndex As Integer) As Windows.Forms.Control
-        Dim nextControls = From prevControl In Me.LayoutControl1.Controls.Cast(Of Control)() Order By prevControl.TabIndex Descending Where prevControl.TabIndex < currentTabIndex And (prevControl.TabStop = True Or prevControl.Parent.TabStop = True) And prevControl.Visible = True And prevControl.GetType().ToString() <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer" Take 1
+        Dim prevControls = From prevControl In Me.LayoutControl1.Controls.Cast(Of Control)() Order By prevControl.TabIndex Descending Where prevControl.TabIndex < currentTabIndex And (prevControl.TabStop = True Or prevControl.Parent.TabStop = True) And prevControl.Visible = True And prevControl.GetType().ToString() <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer" Take 1
 
-        If nextControls.Count = 1 Then
-            nextControls.First.Focus()
-            nextControls.First.TrySelectAll()
-            Return nextControls.First
+        If prevControls.Count = 1 Then
+            prevControls.First.Focus()
+            prevControls.First.TrySelectAll()
+            Return prevControls.First
         Else
             'If no next control is found search from the beginning of the sorted list so the tabbing order works correctly
-            Dim firstControls = From lastControl In Me.LayoutControl1.Controls.Cast(Of Control)() Order By lastControl.TabIndex Descending Where (lastControl.TabStop = True Or lastControl.Parent.TabStop = True) And lastControl.Visible = True And lastControl.GetType().ToString() <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer" Take 1
+            Dim lastControls = From lastControl In Me.LayoutControl1.Controls.Cast(Of Control)() Order By lastControl.TabIndex Descending Where (lastControl.TabStop = True Or lastControl.Parent.TabStop = True) And lastControl.Visible = True And lastControl.GetType().ToString() <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer" Take 1
 
-            If firstControls.Count = 1 Then
-                firstControls.First.Focus()
-                firstControls.First.TrySelectAll()
-                Return firstControls.First
+            If lastControls.Count = 1 Then
+                lastControls.First.Focus()
+                lastControls.First.TrySelectAll()
+                Return lastControls.First
             End If
         End If
 
         Return Nothing
     End Function
 
-    Private Sub frmGroove_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmFace_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ' KeyPreview is set, so the form sees these keys before the focused editor does.
         _keyShift = e.Shift
 
@@ -229,7 +229,7 @@ Partial Friend Class frmFace
 
     End Sub
 
-    Private Sub frmGroove_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmFace_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         _keyShift = e.Shift
     End Sub
 

@@ -199,7 +199,7 @@ Friend Class frmGroove
         _keyShift = e.Shift
         If e.KeyCode = Keys.Escape Then
             Me.Close()
-        ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
+        ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Return Then
             CreateFeature()
 
         End If
@@ -209,7 +209,6 @@ Friend Class frmGroove
     End Sub
     Private Function FocusNextControl(ByVal currentTabIndex As Integer) As Control
 
-        Dim NextOne As Control
         ' FakeFocusContainer is a helper control of the layout control. It is excluded by its type
         ' name so focus never lands on it.
         Dim NextControls = From control As Control In Me.LayoutControl1.Controls
@@ -222,20 +221,18 @@ Friend Class frmGroove
         ' own TabStop is set.
         If NextControls.Count = 1 Then
             NextControls.First.Focus()
-            NextOne = NextControls.First
-            NextOne.TrySelectAll()
+            NextControls.First.TrySelectAll()
             Return NextControls.First
         Else
             'If No Control is found in the same Level as ME. Search the ContainerControl
-            Dim FirstsControls = From firstControl As Control In Me.LayoutControl1.Controls
+            Dim FirstControls = From firstControl As Control In Me.LayoutControl1.Controls
                              Where firstControl.TabStop = True And firstControl.Visible = True And firstControl.GetType.ToString <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer"
                              Order By firstControl.TabIndex
                              Select firstControl Take 1
-            If FirstsControls.Count = 1 Then
-                FirstsControls.First.Focus()
-                NextOne = FirstsControls.First
-                NextOne.TrySelectAll()
-                Return FirstsControls.First
+            If FirstControls.Count = 1 Then
+                FirstControls.First.Focus()
+                FirstControls.First.TrySelectAll()
+                Return FirstControls.First
             Else
                 Return Nothing
             End If
@@ -244,7 +241,6 @@ Friend Class frmGroove
     End Function
     Private Function FocusPrevControl(ByVal currentTabIndex As Integer) As Control
 
-        Dim NextOne As Control
         Dim PrevControls = From prevControl As Control In Me.LayoutControl1.Controls
                          Where prevControl.TabIndex < currentTabIndex And (prevControl.TabStop Or prevControl.Parent.TabStop) And prevControl.Visible = True And (prevControl.GetType.ToString <> "DevExpress.XtraLayout.Helpers.FakeFocusContainer")
                          Order By prevControl.TabIndex Descending
@@ -255,8 +251,7 @@ Friend Class frmGroove
         ' search also accepts controls whose parent has TabStop set.
         If PrevControls.Count = 1 Then
             PrevControls.First.Focus()
-            NextOne = PrevControls.First
-            NextOne.TrySelectAll()
+            PrevControls.First.TrySelectAll()
             Return PrevControls.First
         Else
             'If No Control is found in the same Level as ME. Search the ContainerControl
@@ -267,8 +262,7 @@ Friend Class frmGroove
 
             If LastControls.Count = 1 Then
                 LastControls.First.Focus()
-                NextOne = LastControls.First
-                NextOne.TrySelectAll()
+                LastControls.First.TrySelectAll()
                 Return LastControls.First
             Else
                 Return Nothing
@@ -306,8 +300,7 @@ Friend Class frmGroove
                 ' edtBottomDiam feeds _ID_topDiam.
                 Me.lciTopDiam1.Text = "Bottom Diam 1"
                 Me.lciEnableTopDiam2.Text = "Bottom Diam 2"
-                ' The string "False" converts to the Boolean False.
-                Me.lciTopDiam2.TextVisible = "False"
+                Me.lciTopDiam2.TextVisible = False
                 Me.lciBottomDiam.Text = "Top Diam"
                 Me.lciBottomDiam.TextVisible = True
             Case swtGrooveLocation.OD_Groove
@@ -315,7 +308,7 @@ Friend Class frmGroove
                 Me.lcgFaceGroove.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 Me.lciTopDiam1.Text = "Top Diam 1"
                 Me.lciEnableTopDiam2.Text = "Top Diam 2"
-                Me.lciTopDiam2.TextVisible = "False"
+                Me.lciTopDiam2.TextVisible = False
                 Me.lciBottomDiam.Text = "Bottom Diam"
                 Me.lciBottomDiam.TextVisible = True
         End Select
@@ -332,7 +325,7 @@ Friend Class frmGroove
             Me.lciTopDiam2.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End If
     End Sub
-    Private Sub CheckEdit1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles edtEnableWall2.CheckedChanged
+    Private Sub edtEnableWall2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles edtEnableWall2.CheckedChanged
         If edtEnableWall2.Checked Then
             Me.lciWall2.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             edtWall2_Validate()

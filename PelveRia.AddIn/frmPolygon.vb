@@ -3,7 +3,7 @@ Friend Class frmPolygon
 #Region "Private Declarations"
     Private ReadOnly Property _eDoc() As Esprit.Document
         Get
-            Return CType(Connect.EApp, Esprit.IDualApplication).Document
+            Return Connect.EApp.Document
         End Get
     End Property
     Private _keyShift As Boolean
@@ -93,7 +93,7 @@ Friend Class frmPolygon
         End If
 
     End Sub
-    Private Sub frmGroove_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPolygon_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
 
         ' The form has KeyPreview on, so Esc and Enter are seen here whatever control has focus.
         ' Acting on key-up means a held Enter creates the feature once, not once per repeat.
@@ -106,7 +106,7 @@ Friend Class frmPolygon
         End If
 
     End Sub
-    Private Sub frmGroove_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPolygon_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         _keyShift = e.Shift
 

@@ -117,7 +117,7 @@ Friend Class frmThread
     ''' KeyPreview is set on the form, so these key events arrive before the focused editor handles
     ''' them. Shift is recorded here because KeyPress carries no modifier state.
     ''' </summary>
-    Private Sub frmGroove_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmThread_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         _keyShift = e.Shift
 
         'Handle Escape key
@@ -135,7 +135,7 @@ Friend Class frmThread
             Exit Sub
         End If
     End Sub
-    Private Sub frmGroove_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmThread_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         _keyShift = e.Shift
     End Sub
 

@@ -20,7 +20,7 @@ namespace Esprit
         /// an array of at least that length; a shorter array would not hold the result.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(0x6002000c)]
         void GetElement([MarshalAs(UnmanagedType.LPArray, SizeParamIndex=0, SizeConst=15), Out] double[] Ele);
         /// <summary>
@@ -28,7 +28,7 @@ namespace Esprit
         /// with GetElement can be passed straight back.
         /// </summary>
         [DispId(0x6002000d)]
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void SetElement([MarshalAs(UnmanagedType.LPArray, SizeParamIndex=0, SizeConst=15), In] double[] Ele);
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -110,7 +110,7 @@ namespace Esprit
         /// IEnumerator; changing the id or the marshaler breaks foreach.
         /// </summary>
         [DispId(-4)]
-        [TypeLibFunc((short)1)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalCookie="", MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         [MethodImpl(MethodImplOptions.InternalCall)]
         new IEnumerator GetEnumerator();
@@ -128,7 +128,7 @@ namespace Esprit
         void Remove([MarshalAs(UnmanagedType.Struct), In] object Index);
         [DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalCookie="", MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc((short)1)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         new IEnumerator GetEnumerator();
     }
@@ -145,7 +145,7 @@ namespace Esprit
         void Remove([MarshalAs(UnmanagedType.Struct), In] object Index);
         [DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalCookie="", MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc((short)1)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         new IEnumerator GetEnumerator();
     }
@@ -188,7 +188,7 @@ namespace Esprit
         [DispId(3)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void Remove([MarshalAs(UnmanagedType.Struct), In] object Index);
-        [TypeLibFunc((short)1)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalCookie="", MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         [DispId(-4)]
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -210,11 +210,11 @@ namespace Esprit
         [return: MarshalAs(UnmanagedType.Interface)]
         Sync Add([In] int SyncCodeID, [MarshalAs(UnmanagedType.SafeArray, SafeArraySubType=VarEnum.VT_RECORD, SafeArrayUserDefinedSubType=typeof(ESPSYNCNODE)), In] ref Array pNodes);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(7)]
         void AddSync([MarshalAs(UnmanagedType.Interface), In] Sync Sync);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(8)]
         void Validate();
     }

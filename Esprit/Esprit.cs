@@ -105,7 +105,6 @@ namespace Esprit
     [ComImport, ComSourceInterfaces("Esprit._IDocumentEvents\0\0"), Guid("C8627737-0FFF-4EAB-9289-1271353F111E"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class DocumentClass : IDualDocument, Document, _IDocumentEvents_Event
     {
-        // Methods
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.Interface)]
         [DispId(0x7e)]
@@ -291,7 +290,6 @@ namespace Esprit
     [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("4DAF963E-83F9-4BFE-961F-773D75C36939")]
     public class DraftConicFeatureClass : IDraftConicFeature, DraftConicFeature, IGraphicObject, IFeature, IUnknownElement, System.Collections.IEnumerable
     {
-        // Methods
         [MethodImpl(MethodImplOptions.InternalCall)]
         [TypeLibFunc(TypeLibFuncFlags.FDefaultBind), DispId(0x6002000c)]
         public extern virtual void GetElement([Out, MarshalAs(UnmanagedType.LPArray, SizeParamIndex = 0, SizeConst = 15)] double[] Ele);
@@ -380,7 +378,6 @@ namespace Esprit
     [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("889679F0-74DB-43C0-8273-92733D07A192")]
     public class DraftConicFeaturesClass : IDraftConicFeatures, DraftConicFeatures, System.Collections.IEnumerable
     {
-        // Methods
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(3)]
         public extern virtual void Remove([In, MarshalAs(UnmanagedType.Struct)] object Index);
@@ -396,7 +393,6 @@ namespace Esprit
     [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), Guid("9CAFABA6-1A73-4966-8AAA-F43414FE75B4")]
     public class EDM_MachineSetupClass : IEDM_MachineSetup, EDM_MachineSetup
     {
-        // Methods
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x10)]
         public extern virtual void Save([In, MarshalAs(UnmanagedType.BStr)] string FileName);

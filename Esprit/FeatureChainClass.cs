@@ -2,7 +2,7 @@ namespace Esprit
 {
     /// <summary>
     /// COM class of a single feature chain. Its class id is not known here, so it is declared
-    /// without one; the members are dispatched to the native object like its siblings'.
+    /// without one and is not imported; the library only compares types with it.
     /// </summary>
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]

@@ -5,11 +5,11 @@ using System.Collections;
 
 namespace Esprit{
 	/// <summary>
-	/// TypeLibType 4288 combines the dual, dispatchable and nonextensible flags, so calls go
+	/// The dual, dispatchable and nonextensible TypeLibType flags mean that calls go
 	/// through the vtable in declared order; reordering members here would call the wrong COM
 	/// method.
 	/// </summary>
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("91E140DE-00E2-469D-B294-D8795244878F")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("91E140DE-00E2-469D-B294-D8795244878F")]
 	public interface ITurrets : IEnumerable {
 
 		[return: MarshalAsAttribute(UnmanagedType.Interface)]
@@ -30,7 +30,7 @@ namespace Esprit{
 		/// </summary>
 		[return: MarshalAsAttribute(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(1))), DispId(-4)] 
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)] 
 		new IEnumerator GetEnumerator(); 
 
 	}

@@ -3,7 +3,7 @@ using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("DCB37051-DA40-45D8-B8D4-2F06C55668CA")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("DCB37051-DA40-45D8-B8D4-2F06C55668CA")]
 	public interface IVectorVisualAttribute {
 
 		/// <summary>

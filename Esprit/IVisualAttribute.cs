@@ -4,15 +4,15 @@ using System.Runtime.InteropServices;
 using EspritGeometryBase;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("CCB3C0DB-BDCB-440a-B335-836EF98AFF95")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("CCB3C0DB-BDCB-440a-B335-836EF98AFF95")]
 	public interface IVisualAttribute {
 
 		/// <summary>
-		/// TypeLibFunc 64 marks this member hidden from browsers, yet it keeps its vtable slot and
+		/// TypeLibFunc FHidden marks this member hidden from browsers, yet it keeps its vtable slot and
 		/// stays callable.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(64)))] 
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)] 
 		[DispId(1610743821)] 
 		void SetCacheUVW([In, MarshalAsAttribute(UnmanagedType.Interface)] IComPoint Po, [In, MarshalAsAttribute(UnmanagedType.Interface)] IComVector ComVectorU, [In, MarshalAsAttribute(UnmanagedType.Interface)] IComVector ComVectorV, [In, MarshalAsAttribute(UnmanagedType.Interface)] IComVector ComVectorW); 
 
@@ -21,7 +21,7 @@ namespace Esprit{
 		/// returns true.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(64)))] 
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)] 
 		[DispId(1610743822)] 
 		bool HasCachedUVW([Out, MarshalAsAttribute(UnmanagedType.Interface)] out IComPoint Po, [Out, MarshalAsAttribute(UnmanagedType.Interface)] out IComVector ComVectorU, [Out, MarshalAsAttribute(UnmanagedType.Interface)] out IComVector ComVectorV, [Out, MarshalAsAttribute(UnmanagedType.Interface)] out IComVector ComVectorW); 
 

@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 using System.Collections;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("4193520B-2C22-43a0-96A8-FE722136731A")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("4193520B-2C22-43a0-96A8-FE722136731A")]
 	public interface IVisualAttributes : IEnumerable {
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -20,7 +20,7 @@ namespace Esprit{
 
 		[return: MarshalAsAttribute(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(1))), DispId(-4)] 
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)] 
 		new IEnumerator GetEnumerator(); 
 
 		/// <summary>

@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 using EspritConstants;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("5EA6E570-9CA8-4FA9-8ABE-EE03CBF6F1D8")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("5EA6E570-9CA8-4FA9-8ABE-EE03CBF6F1D8")]
 	public interface IWindow {
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -56,7 +56,7 @@ namespace Esprit{
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(20)] 
-		[TypeLibFunc(((System.Int16)(64)))] 
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)] 
 		void SetActiveView(); 
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]

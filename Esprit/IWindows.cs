@@ -5,7 +5,7 @@ using System.Collections;
 using EspritConstants;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("0426E912-B61D-42bf-AA6D-A4344CEFFECE")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("0426E912-B61D-42bf-AA6D-A4344CEFFECE")]
 	public interface IWindows : IEnumerable {
 
 		/// <summary>
@@ -26,7 +26,7 @@ namespace Esprit{
 		/// </summary>
 		[return: MarshalAsAttribute(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(1))), DispId(-4)] 
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)] 
 		new IEnumerator GetEnumerator(); 
 
 		/// <summary>

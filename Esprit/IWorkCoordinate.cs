@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 using EspritGeometryBase;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("83D594E5-4DC1-4e82-8B9E-4395D8D69CA5")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("83D594E5-4DC1-4e82-8B9E-4395D8D69CA5")]
 	public interface IWorkCoordinate : IGraphicObject {
 
 		/// <summary>
@@ -12,12 +12,12 @@ namespace Esprit{
 		/// each moves a block of 15 doubles.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(64)))] 
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)] 
 		[DispId(1610743820)] 
 		void GetElement([Out, MarshalAsAttribute(UnmanagedType.LPArray, SizeParamIndex=0, SizeConst=15)] double[] Ele); 
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(64)))] 
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)] 
 		[DispId(1610743821)] 
 		void SetElement([In, MarshalAsAttribute(UnmanagedType.LPArray, SizeParamIndex=0, SizeConst=15)] double[] Ele); 
 

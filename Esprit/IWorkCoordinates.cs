@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 using System.Collections;
 
 namespace Esprit{
-	[TypeLibType(((System.Int16)(4288))), ComImport, Guid("66DBC31B-F8B3-4e4e-98F3-197354D54BA2")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport, Guid("66DBC31B-F8B3-4e4e-98F3-197354D54BA2")]
 	public interface IWorkCoordinates : IEnumerable {
 
 		/// <summary>

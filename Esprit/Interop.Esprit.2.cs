@@ -7,11 +7,11 @@ namespace Esprit
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// ClassInterface 0 (None) means no class interface is generated, so members are reached only
+    /// ClassInterfaceType.None means no class interface is generated, so members are reached only
     /// through the implemented interfaces; the Guid must match the registered coclass or activation
     /// fails.
     /// </summary>
-    [ComImport, Guid("335C3411-C144-4022-9623-244B6FCB70A6"), ClassInterface((short) 0), TypeLibType((short) 2)]
+    [ComImport, Guid("335C3411-C144-4022-9623-244B6FCB70A6"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class SyncCodesClass : ISyncCodes, SyncCodes, IEnumerable
     {
         [return: MarshalAs(UnmanagedType.Interface)]
@@ -24,7 +24,7 @@ namespace Esprit
         /// DispId -4 is the standard COM identifier for the enumerator.
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(1)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         public virtual extern IEnumerator GetEnumerator();
     }
 
@@ -32,7 +32,7 @@ namespace Esprit
     /// ComSourceInterfaces links the COM event source to _ISyncsEvents_Event so .NET handlers can
     /// subscribe; the double null ends the interface list.
     /// </summary>
-    [ComImport, Guid("89FC3A66-F799-4432-AEA0-616DA902BBCE"), TypeLibType((short) 2), ClassInterface((short) 0), ComSourceInterfaces("Esprit._ISyncsEvents\0\0")]
+    [ComImport, Guid("89FC3A66-F799-4432-AEA0-616DA902BBCE"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), ComSourceInterfaces("Esprit._ISyncsEvents\0\0")]
     public class SyncsClass : ISyncs, Syncs, _ISyncsEvents_Event, IEnumerable
     {
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
@@ -43,20 +43,20 @@ namespace Esprit
         [return: MarshalAs(UnmanagedType.Interface)]
         [DispId(6), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern Sync Add([In] int SyncCodeID, [In, MarshalAs(UnmanagedType.SafeArray, SafeArraySubType=VarEnum.VT_RECORD, SafeArrayUserDefinedSubType=typeof(ESPSYNCNODE))] ref Array pNodes);
-        [DispId(7), TypeLibFunc(0x40), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(7), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void AddSync([In, MarshalAs(UnmanagedType.Interface)] Sync Sync);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(8), TypeLibFunc(0x40)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(8), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern void Validate();
     }
 
-    [ComImport, TypeLibType((short) 2), Guid("996E1D89-291F-4004-893F-C6F9545D589D"), ClassInterface((short) 0)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("996E1D89-291F-4004-893F-C6F9545D589D"), ClassInterface(ClassInterfaceType.None)]
     public class TechnologyCuttingDatabaseClass : ITechnologyCuttingDatabase, TechnologyCuttingDatabase
     {
         [DispId(1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern bool GetCutSettings([In, MarshalAs(UnmanagedType.IDispatch)] object Technology, [In] EspritConstants.espCutSettingsType CuttingDataType);
     }
 
-    [ComImport, Guid("4C0ED227-2F42-4904-B2FA-2812AC15FDC3"), TypeLibType((short) 2), ClassInterface((short) 0)]
+    [ComImport, Guid("4C0ED227-2F42-4904-B2FA-2812AC15FDC3"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
     public class ToolBarClass : IToolBar, ToolBar
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(7)]
@@ -79,7 +79,7 @@ namespace Esprit
         public virtual extern bool Visible { get; set; }
     }
 
-    [ComImport, TypeLibType((short) 2), ClassInterface((short) 0), Guid("3E167BE8-C7F1-482C-80E5-0D45C8D0DE7E")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), Guid("3E167BE8-C7F1-482C-80E5-0D45C8D0DE7E")]
     public class ToolBarControlClass : IToolBarControl, ToolBarControl
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(7)]
@@ -90,7 +90,7 @@ namespace Esprit
         public virtual extern bool Enabled { get; set; }
     }
 
-    [ComImport, TypeLibType((short) 2), ClassInterface((short) 0), Guid("EB967221-3C55-4BD7-9BF3-95F169E3E33A")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), Guid("EB967221-3C55-4BD7-9BF3-95F169E3E33A")]
     public class ToolBarsClass : IToolBars, ToolBars, IEnumerable
     {
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
@@ -107,7 +107,7 @@ namespace Esprit
         public virtual extern ToolBar this[object Index] { get; }
     }
 
-    [ComImport, ClassInterface((short) 0), TypeLibType((short) 2), Guid("397911DC-BF58-45AD-B302-23D37D18EABA"), DefaultMember("ItemCopy")]
+    [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("397911DC-BF58-45AD-B302-23D37D18EABA"), DefaultMember("ItemCopy")]
     public class ToolPathClass : IToolPath, ToolPath
     {
         /// <summary>
@@ -177,7 +177,7 @@ namespace Esprit
         public object data;
     }
 
-    [ClassInterface((short) 0), Guid("5DADB725-4793-444E-8DAD-F6298561F121"), ComImport, TypeLibType((short) 2)]
+    [ClassInterface(ClassInterfaceType.None), Guid("5DADB725-4793-444E-8DAD-F6298561F121"), ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class TurretsClass : ITurrets, Turrets, IEnumerable
     {
         [return: MarshalAs(UnmanagedType.Interface)]
@@ -186,24 +186,24 @@ namespace Esprit
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(3)]
         public virtual extern void Remove([In, MarshalAs(UnmanagedType.Struct)] object Index);
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(1)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         public virtual extern IEnumerator GetEnumerator();
     }
 
-    [TypeLibType((short) 2), Guid("E7BE0C22-A487-41A4-9A86-4D363098B346"), ComImport, ClassInterface((short) 0)]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("E7BE0C22-A487-41A4-9A86-4D363098B346"), ComImport, ClassInterface(ClassInterfaceType.None)]
     public class UnknownElementClass : IUnknownElement, UnknownElement
     {
         /// <summary>
         /// The caller must allocate at least 15 doubles; Out copies the native values back into
         /// that same array, so a shorter array risks reading or writing past its end.
         /// </summary>
-        [DispId(0x6001000c), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(0x40)]
+        [DispId(0x6001000c), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern void GetElement([MarshalAs(UnmanagedType.LPArray, SizeConst=15, SizeParamIndex=0), Out] double[] Ele);
         /// <summary>
         /// Sends the first 15 doubles of the array, so it must hold at least 15 values, matching
         /// the element layout GetElement fills.
         /// </summary>
-        [TypeLibFunc(0x40), DispId(0x6001000d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(0x6001000d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void SetElement([MarshalAs(UnmanagedType.LPArray, SizeConst=15, SizeParamIndex=0), In] double[] Ele);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x19)]
         public virtual extern void FireProgrammableEvent();
@@ -216,24 +216,24 @@ namespace Esprit
         public virtual extern int Color { get; set; }
     }
 
-    [ComImport, Guid("A174EED4-EE54-4F38-969F-F6E5032B2BC5"), ClassInterface((short) 0), TypeLibType((short) 2)]
+    [ComImport, Guid("A174EED4-EE54-4F38-969F-F6E5032B2BC5"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class VisualAttributeClass : IVisualAttribute, VisualAttribute
     {
         /// <summary>
         /// All four arguments are COM interfaces from the geometry library, so plain managed
         /// objects that lack these interfaces cannot be passed.
         /// </summary>
-        [DispId(0x6001000d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(0x40)]
+        [DispId(0x6001000d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern void SetCacheUVW([In, MarshalAs(UnmanagedType.Interface)] EspritGeometryBase.IComPoint Po, [In, MarshalAs(UnmanagedType.Interface)] EspritGeometryBase.IComVector ComVectorU, [In, MarshalAs(UnmanagedType.Interface)] EspritGeometryBase.IComVector ComVectorV, [In, MarshalAs(UnmanagedType.Interface)] EspritGeometryBase.IComVector ComVectorW);
         /// <summary>
         /// The four out parameters are filled only by the server; use them only when the result is
         /// true.
         /// </summary>
-        [TypeLibFunc(0x40), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x6001000e)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x6001000e)]
         public virtual extern bool HasCachedUVW([MarshalAs(UnmanagedType.Interface)] out EspritGeometryBase.IComPoint Po, [MarshalAs(UnmanagedType.Interface)] out EspritGeometryBase.IComVector ComVectorU, [MarshalAs(UnmanagedType.Interface)] out EspritGeometryBase.IComVector ComVectorV, [MarshalAs(UnmanagedType.Interface)] out EspritGeometryBase.IComVector ComVectorW);
     }
 
-    [Guid("DDBA8E07-DFA5-4C01-904E-A7A7FA9C0EBA"), TypeLibType((short) 2), ClassInterface((short) 0), ComImport]
+    [Guid("DDBA8E07-DFA5-4C01-904E-A7A7FA9C0EBA"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), ComImport]
     public class VisualAttributesClass : IVisualAttributes, VisualAttributes, IEnumerable
     {
         [DispId(1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -241,7 +241,7 @@ namespace Esprit
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(3)]
         public virtual extern void Remove([In, MarshalAs(UnmanagedType.Struct)] object IndexOrObject);
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc(1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4)]
         public virtual extern IEnumerator GetEnumerator();
         [return: MarshalAs(UnmanagedType.Interface)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(6)]

@@ -4,10 +4,10 @@ using System.Runtime.InteropServices;
 
 namespace Esprit{
 	/// <summary>
-	/// ClassInterface 0 means no class interface is generated, so members are reached through the
+	/// ClassInterfaceType.None means no class interface is generated, so members are reached through the
 	/// implemented interfaces; events come from _IMachineSetupEvents.
 	/// </summary>
-	[ComSourceInterfaces("Esprit._IMachineSetupEvents\0\0"), ClassInterface(((System.Int16)(0))), TypeLibType(((System.Int16)(2))), Guid("C3A1153F-E31E-4aca-A2EF-CCF594919B82")]
+	[ComSourceInterfaces("Esprit._IMachineSetupEvents\0\0"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("C3A1153F-E31E-4aca-A2EF-CCF594919B82")]
 	[ComImport] 
 	public class LatheMachineSetupClass : ILatheMachineSetup, LatheMachineSetup, _IMachineSetupEvents_Event
 	{

@@ -8,7 +8,7 @@ namespace Esprit{
 	/// This coclass is a ComImport shell; all its methods are implemented by the runtime through
 	/// COM.
 	/// </summary>
-	[TypeLibType(((System.Int16)(2))), Guid("2A621102-A428-4c7b-B806-A5DFB7B2088B"), ClassInterface(((System.Int16)(0)))]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("2A621102-A428-4c7b-B806-A5DFB7B2088B"), ClassInterface(ClassInterfaceType.None)]
 	[ComImport] 
 	public class LayersClass : ILayers, Layers, IEnumerable
 	{
@@ -28,7 +28,7 @@ namespace Esprit{
 		/// </summary>
 		[return: MarshalAsAttribute(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(((System.Int16)(1))), DispId(-4)] 
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)] 
 		public virtual extern IEnumerator GetEnumerator(); 
 
 

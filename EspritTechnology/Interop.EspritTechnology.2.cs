@@ -3,13 +3,13 @@ namespace EspritTechnology
     /// <summary>
     /// The Guid must match the interface identifier in the type library, because the runtime uses
     /// it for QueryInterface. Changing it makes every cast from a library object to this interface
-    /// fail. TypeLibType 4288 is 0x10C0, which combines the Dispatchable, Dual and NonExtensible
-    /// flags. The members must therefore keep the library's vtable order, since calls go through
-    /// vtable slots in the order they are declared here.
+    /// fail. Its TypeLibType flags are Dispatchable, Dual and NonExtensible. The members must
+    /// therefore keep the library's vtable order, since calls go through vtable slots in the order
+    /// they are declared here.
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("2765580B-F04C-4E9E-A928-A8260980FDD5")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMold3dContour
     {
         /// <summary>
@@ -54,7 +54,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("2FE20076-A501-44BA-AC73-FD121D17B115")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMoldBetweenCurves
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.CompilerServices.SpecialName()]
@@ -88,7 +88,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("8995C962-7979-447D-828A-512C9AC35BB5")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMill5xTrochoidalChannelRoughing
     {
         /// <summary>
@@ -121,7 +121,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("0F8E66FF-DDF4-402C-9E8A-2E32A195A21C")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMill5xSurfaceSwarf
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.CompilerServices.SpecialName()]
@@ -154,7 +154,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("9FDC5C3F-9E5A-42AF-9B28-4770970F980E")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMill5xSwarf
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.CompilerServices.SpecialName()]
@@ -182,7 +182,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("C3FEADE0-C20B-4539-80A9-F81E068DA06B")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMill5xImpeller
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.CompilerServices.SpecialName()]
@@ -212,7 +212,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("D6D6691A-2CE4-4016-9F1C-C4D9C6A71BB9")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMoldConcentricFinishing
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.CompilerServices.SpecialName()]
@@ -238,7 +238,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("52905EFB-429E-4C9B-A3BA-D1C096F5A08B")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMill5xExternalRapidLink
     {
         /// <summary>
@@ -259,7 +259,7 @@ namespace EspritTechnology
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("F9C18976-978D-4466-A7EF-5AF4EC4F2566")]
-    [System.Runtime.InteropServices.TypeLibType((System.Int16)(4288))]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface ITechMill5xContourMilling
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.CompilerServices.SpecialName()]

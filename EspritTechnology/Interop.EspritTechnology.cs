@@ -10,7 +10,7 @@ namespace EspritTechnology
 	/// </summary>
 	[ComImport]
 	[Guid("0B30BAE9-98B2-49B6-AECB-B29471500AFF")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMill5xSurfaceSwarf
 	{
 		/// <summary>
@@ -46,7 +46,7 @@ namespace EspritTechnology
 	/// members breaks calls even when the DispIds stay unchanged.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("B7858DE3-BA36-40D5-8B92-37FDA3EB3ACE")]
 	public interface ITechLatheMill5xSwarf
 	{
@@ -79,7 +79,7 @@ namespace EspritTechnology
 	/// first), which follows this interface's own vtable; keep it as is.
 	/// </summary>
 	[Guid("9CE1F42E-7557-49A2-A2A6-59473ABA9FB7")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface ITechLatheMill5xTrochoidalChannelRoughing
 	{
@@ -112,7 +112,7 @@ namespace EspritTechnology
 	/// above the others (59 here), matching their type library layout.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("E36BC9C4-3AA7-440C-BDD3-A96D86AF1EF4")]
 	public interface ITechLatheMold3dContour
 	{
@@ -138,7 +138,7 @@ namespace EspritTechnology
 
 	[Guid("82CCC678-B821-4F15-85F6-6A5363FE7D8F")]
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMoldBetweenCurves
 	{
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -167,7 +167,7 @@ namespace EspritTechnology
 	/// </summary>
 	[Guid("60CA8CFD-B95E-42CB-A548-96DEDE4F2C0E")]
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMoldConcentricFinishing
 	{
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -188,7 +188,7 @@ namespace EspritTechnology
 	/// Corner remachining also lacks feed links; only the two shown property pairs exist on this
 	/// interface.
 	/// </summary>
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("A2F6011C-5B1B-4F45-A883-E0B12B870692")]
 	[ComImport]
 	public interface ITechLatheMoldCornerRemachining
@@ -211,7 +211,7 @@ namespace EspritTechnology
 	/// Floor finishing exposes approach and rapid-link lists only.
 	/// </summary>
 	[Guid("615CDE7B-6048-47A8-A378-D24EE0E92461")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface ITechLatheMoldFloorFinishing
 	{
@@ -230,7 +230,7 @@ namespace EspritTechnology
 	}
 
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("A4179D37-65DA-43EE-A60E-58A090F45717")]
 	public interface ITechLatheMoldParallelPlanes
 	{
@@ -259,7 +259,7 @@ namespace EspritTechnology
 	/// </summary>
 	[ComImport]
 	[Guid("FAAE2264-920D-493C-8512-54CE42E9AFFC")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMoldPencilTracing
 	{
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -278,7 +278,7 @@ namespace EspritTechnology
 
 	[ComImport]
 	[Guid("A55F4C1B-A1FA-455F-81B9-31872755D47C")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMoldRadial
 	{
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -303,7 +303,7 @@ namespace EspritTechnology
 
 	[Guid("C826CAB3-CABB-48F5-BACF-50E7DF37E5C6")]
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMoldRoughing
 	{
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -330,7 +330,7 @@ namespace EspritTechnology
 	/// Spiral exposes approach and rapid-link lists only.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("20514F77-7234-4768-8789-0ADD2BA2DE2F")]
 	public interface ITechLatheMoldSpiral
 	{
@@ -350,7 +350,7 @@ namespace EspritTechnology
 
 	[Guid("810C35D2-3B72-40F6-B645-EC9E4D72E31A")]
 	[ComImport]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface ITechLatheMoldZLevel
 	{
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -378,7 +378,7 @@ namespace EspritTechnology
 	/// rise 32, 35, 38.
 	/// </summary>
 	[Guid("F9EC9992-CC2E-4092-9A30-3BE6D6253CCB")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface ITechMill5xBlade
 	{
@@ -407,7 +407,7 @@ namespace EspritTechnology
 	/// numbering within each interface, not by sharing the member.
 	/// </summary>
 	[Guid("6B0DA8E3-2DEA-4961-8496-4CB1EC37F217")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface ITechMill5xComposite
 	{
